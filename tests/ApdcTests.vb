@@ -1,0 +1,65 @@
+Public Class ApdcTests
+    Private ReadOnly c As apdc = Host(GetType(apdc))
+    Private ReadOnly changes As New Counter(c, "dcchange")
+
+    <Fact>
+    Public Sub SetdcAndGetdcRaiseOnce()
+        c.setdc(12.34)
+        Assert.Equal("12.34", c.getdc())
+        Assert.Equal(1, changes.Count)
+        c.setdc(0.02)
+        Assert.Equal("0.02", c.getdc())
+    End Sub
+
+    <Fact>
+    Public Sub StepsOfTenOneTenthAndHundredthClamped()
+        c.setdc(12.34)
+        Dim ups = {"btnp_4", "btnp_3", "btnp_2", "btnp_1"}
+        Dim after = {"22.34", "13.34", "12.44", "12.35"}
+        For k = 0 To 3
+            Click(c, ups(k))
+            Assert.Equal(after(k), c.getdc())
+            Click(c, ups(k).Replace("p", "m"))
+            Assert.Equal("12.34", c.getdc())
+        Next
+        Assert.Equal(9, changes.Count)
+        c.maxdc = 1500
+        c.mindc = 1000
+        Click(c, "btnp_4")
+        Assert.Equal("15.00", c.getdc())
+        Click(c, "btnm_4")
+        Assert.Equal("10.00", c.getdc())
+    End Sub
+
+    <Fact>
+    Public Sub HoldRepeatsUntilThePointerLeaves()
+        c.speed = 20
+        c.setdc(50)
+        Hold(c, "btnm_1", 500, release:="OnMouseLeave")
+        Dim steps = changes.Count - 1
+        Assert.InRange(steps, 3, 25)
+        Assert.Equal(5000 - steps, CInt(c.getdc().Replace(".", "")))
+        Pump(150)
+        Assert.Equal(steps, changes.Count - 1)
+    End Sub
+
+    <Fact>
+    Public Sub TypedDigitsAreTakenClampedAndChecked()
+        c.setdc(12.34)
+        Type(c, "txtpulse_2", "7")
+        Assert.Equal("12.74", c.getdc())
+        Assert.Equal(2, changes.Count)
+        c.maxdc = 1500
+        Type(c, "txtpulse_3", "9")
+        Assert.Equal("15.00", c.getdc())
+        Assert.True(Warned(Sub() Type(c, "txtpulse_4", "a")))
+        Assert.Equal("5.00", c.getdc())
+    End Sub
+
+    <Fact>
+    Public Sub StartReannounces()
+        c.setdc(10)
+        c.start()
+        Assert.Equal(2, changes.Count)
+    End Sub
+End Class
