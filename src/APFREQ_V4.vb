@@ -181,10 +181,10 @@ ll:     MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     ''' raised.
     ''' </summary>
     Public Sub setf(ByVal fq As String, Optional ByVal silent As Boolean = False)
-        oks = False
         ' Strings of 11 or more characters change nothing, and lengths 4 to 10 leave the digits as
         ' they are.
         If fq.Length < 11 Then
+            oks = False
             If fq.Length = 3 Then
                 TextBox6.Text = fq(0)
                 TextBox7.Text = fq(1)

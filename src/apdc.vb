@@ -155,6 +155,10 @@ Public Class apdc
         send(txtpulse_2)
     End Sub
 
+    Private Sub txtpulse_1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtpulse_1.TextChanged
+        send(txtpulse_1)
+    End Sub
+
     Private Sub send(ByVal sender As TextBox)
         If oks = True Then
 
@@ -186,8 +190,8 @@ Public Class apdc
             v = APConv.StrToD(s)
 
 
-            ' Writes the limit's digits right-aligned. These writes happen with oks True, so boxes
-            ' 4, 3 and 2 re-enter send through TextChanged. If the limit text is longer than four
+            ' Writes the limit's digits right-aligned. These writes happen with oks True, so each
+            ' changed box re-enters send through TextChanged. If the limit text is longer than four
             ' characters, no branch matches.
             If v > maxdc_int Then
                 If APConv.ToStr(maxdc_int).Length = 1 Then

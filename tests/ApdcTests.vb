@@ -44,16 +44,26 @@ Public Class ApdcTests
     End Sub
 
     <Fact>
-    Public Sub TypedDigitsAreTakenClampedAndChecked()
-        c.setdc(12.34)
-        Type(c, "txtpulse_2", "7")
-        Assert.Equal("12.74", c.getdc())
-        Assert.Equal(2, changes.Count)
+    Public Sub TypedDigitsInAllFourBoxesAreTakenClampedAndChecked()
+        Dim boxes = {"txtpulse_4", "txtpulse_3", "txtpulse_2", "txtpulse_1"}
+        Dim after = {"72.34", "17.34", "12.74", "12.37"}
+        For k = 0 To 3
+            c.setdc(12.34)
+            Dim before = changes.Count
+            Type(c, boxes(k), "7")
+            Assert.Equal(after(k), c.getdc())
+            Assert.Equal(before + 1, changes.Count)
+        Next
         c.maxdc = 1500
         Type(c, "txtpulse_3", "9")
         Assert.Equal("15.00", c.getdc())
+        c.setdc(0.02)
+        Type(c, "txtpulse_1", "0")
+        Assert.Equal("0.02", c.getdc())
+        Assert.True(Warned(Sub() Type(c, "txtpulse_1", "x")))
+        Assert.Equal("", Part(c, "txtpulse_1").Text)
         Assert.True(Warned(Sub() Type(c, "txtpulse_4", "a")))
-        Assert.Equal("5.00", c.getdc())
+        Assert.Equal("", Part(c, "txtpulse_4").Text)
     End Sub
 
     <Fact>

@@ -61,6 +61,19 @@ Public Class ApfreqV4Tests
     End Sub
 
     <Fact>
+    Public Sub SetfOfElevenCharactersChangesNothingAndTypingStaysChecked()
+        c.setf("050")
+        c.setf("12345678901")
+        Assert.Equal("050", c.getfreq())
+        Assert.Equal(1, changes.Count)
+        Assert.True(Warned(Sub() Type(c, "TextBox7", "x")))
+        Assert.Equal("", Part(c, "TextBox7").Text)
+        Type(c, "TextBox7", "2")
+        Click(c, "Button14")
+        Assert.Equal("030", c.getfreq())
+    End Sub
+
+    <Fact>
     Public Sub StartReannouncesOnlyOnceAValueIsSet()
         c.start()
         Assert.Equal(0, changes.Count)
