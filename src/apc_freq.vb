@@ -166,7 +166,9 @@ Public Class apc_freq
             Return
         End If
 
+        OmitTbEvent = True
         AddOffset(HoldDelta)
+        OmitTbEvent = False
         send()
     End Sub
 
@@ -312,7 +314,7 @@ Public Class apc_freq
                     ' CLng rounds first, so a MinStep that rounds to zero skips all
                     ' multiple-snapping and only the ±MinStep widening applies.
                     If CLng(Me.MinStep) <> 0 Then
-                        Offset -= (Offset - CLng(Offset) \ CLng(Me.MinStep) * Me.MinStep)
+                        Offset -= (Offset - (CLng(Offset) \ CLng(Me.MinStep)) * Me.MinStep)
                     End If
                 End If
             End If
@@ -321,7 +323,7 @@ Public Class apc_freq
             If CLng(Me.MinStep) <> 0 Then
                 ' Snaps the new value to a multiple of MinStep using the rounded Long, which drops
                 ' any fraction. For example, 1010 + 25 = 1035 becomes 41 * 25 = 1025.
-                newval -= (newval - CLng(newval) \ CLng(Me.MinStep) * Me.MinStep)
+                newval -= (newval - (CLng(newval) \ CLng(Me.MinStep)) * Me.MinStep)
             End If
         Else
             newval = val_int + Offset
@@ -445,6 +447,7 @@ Public Class apc_freq
         ' = 521, so the width is 524.
         Me.Size = New Size(x + 3, Me.Size.Height)
         OmitTbEvent = True
+        AddOffset(0)
         OmitTbEvent = False
     End Sub
 

@@ -155,7 +155,9 @@ Public Class apfreq_v2
             HoldDelayCount = HoldDelayCount - 1
             Exit Sub
         End If
+        OmitTbEvent = True
         AddOffset(HoldDelta)
+        OmitTbEvent = False
         send()
     End Sub
 
@@ -280,12 +282,12 @@ Public Class apfreq_v2
                 Else
                     ' Mod keeps the sign of Offset, so both signs truncate toward zero: 130
                     ' becomes 125 and -130 becomes -125.
-                    Offset = Offset - (Offset Mod MinStep)
+                    Offset = Offset - (CDec(Offset) Mod CDec(MinStep))
                 End If
             End If
             temp = val_int + Offset
             ' Drops the remainder, so 1010 becomes 1000 with MinStep 25.
-            temp = temp - (temp Mod MinStep)
+            temp = temp - (CDec(temp) Mod CDec(MinStep))
         Else
             temp = val_int + Offset
         End If
@@ -493,6 +495,7 @@ Public Class apfreq_v2
         Me.Size = New System.Drawing.Size(xg + 3, Me.Size.Height)
 
         OmitTbEvent = True
+        AddOffset(0)
         OmitTbEvent = False
 
     End Sub

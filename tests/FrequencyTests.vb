@@ -48,6 +48,69 @@ Public Class FrequencyTests
     <Theory>
     <InlineData(GetType(apc_freq))>
     <InlineData(GetType(apfreq_v2))>
+    Public Sub MinStepSnapsAndMovesAStepAClick(ByVal kind As Type)
+        Place(kind)
+        c.MinStep = 10
+        c.SetVal(100000.0)
+        Assert.Equal(100000.0, CDbl(c.GetVal()))
+        Click(c, "btnU0")
+        Assert.Equal(100010.0, CDbl(c.GetVal()))
+        Click(c, "btnU2")
+        Assert.Equal(100110.0, CDbl(c.GetVal()))
+        c.MinStep = 25
+        c.SetVal(1035.0)
+        Assert.Equal(1025.0, CDbl(c.GetVal()))
+    End Sub
+
+    <Fact>
+    Public Sub ApfreqV2FractionalMinStepKeepsGridValuesAndStepsOnce()
+        Place(GetType(apfreq_v2))
+        c.MinStep = 0.1
+        c.SetVal(1000.3)
+        Assert.Equal(1000.3, CDbl(c.GetVal()))
+        c.SetVal(1000.0)
+        For k = 1 To 3
+            Click(c, "btnUK1")
+        Next
+        Assert.Equal(1000.3, CDbl(c.GetVal()))
+        c.MinStep = 0.4
+        c.SetVal(2000.0)
+        Assert.Equal(2000.0, CDbl(c.GetVal()))
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(apc_freq))>
+    <InlineData(GetType(apfreq_v2))>
+    Public Sub FreshControlShowsItsValueAndReshapeKeepsItInSync(ByVal kind As Type)
+        Place(kind)
+        Assert.Equal(1000.0, CDbl(c.GetVal()))
+        Click(c, "btnU0")
+        Assert.Equal(1001.0, CDbl(c.GetVal()))
+        c.SetVal(123456.789, True)
+        c.DigitsFrac = 1
+        c.DigitsInt = 4
+        Assert.Equal("3", Part(c, "tb3").Text)
+        Assert.Equal("7", Part(c, "tbK1").Text)
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(apc_freq))>
+    <InlineData(GetType(apfreq_v2))>
+    Public Sub HoldRepeatsOneStepAnEventATick(ByVal kind As Type)
+        Place(kind)
+        c.speed = 20
+        c.SetVal(1999.0)
+        Hold(c, "btnU0", 500)
+        Dim steps = changes.Count - 1
+        Assert.InRange(steps, 3, 25)
+        Assert.Equal(1999.0 + steps, CDbl(c.GetVal()))
+        Pump(150)
+        Assert.Equal(steps, changes.Count - 1)
+    End Sub
+
+    <Theory>
+    <InlineData(GetType(apc_freq))>
+    <InlineData(GetType(apfreq_v2))>
     Public Sub TypedDigitIsTakenAndNonDigitWarnsAndRestores(ByVal kind As Type)
         Place(kind)
         c.SetVal(123456.789)
