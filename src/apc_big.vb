@@ -317,6 +317,8 @@ Public Class apc_big
             lblpoint.Location = New Point(x, lblpoint.Location.Y)
             lblpoint.Visible = True
             x = x + 16
+        Else
+            lblpoint.Visible = False
         End If
         For i = 0 To DigitsFrac - 1
             setDigitFracX(i, x)

@@ -373,7 +373,9 @@ Public Class apc_small
         Else
             ' This is an event, fired when one of the buttons is pressed
 
+            OmitTbEvent = True
             AddOffset(HoldDelta)
+            OmitTbEvent = False
             send()
         End If
         Exit Sub
@@ -631,6 +633,8 @@ Public Class apc_small
             lblpoint.Location = New Point(x, lblpoint.Location.Y)
             lblpoint.Visible = True
             x += 16                                 ' set next digit
+        Else
+            lblpoint.Visible = False
         End If
         For i = 0 To DigitsFracI - 1
             setDigitFracX(i, x)                     ' position digit on screen

@@ -304,7 +304,9 @@ Public Class apsmall
             HoldDelayCount -= 1
 
         Else
+            OmitTbEvent = True
             AddOffset(HoldDelta)
+            OmitTbEvent = False
             send()
         End If
     End Sub
@@ -429,13 +431,13 @@ Public Class apsmall
                     Offset = -MinStep
                 Else
                     ' Offsets larger than one step are cut down to a whole number of steps.
-                    Offset -= Offset Mod MinStep
+                    Offset -= CDec(Offset) Mod CDec(MinStep)
                 End If
             End If
             NewVal = ValI + Offset
             ' Mod keeps the sign of the dividend, so this snaps toward zero. With MinStep 0.5, 1.3
             ' becomes 1.0 and -1.3 becomes -1.0.
-            NewVal -= NewVal Mod MinStep
+            NewVal -= CDec(NewVal) Mod CDec(MinStep)
         Else
             NewVal = ValI + Offset
         End If

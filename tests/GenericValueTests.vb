@@ -69,6 +69,24 @@ Public Class GenericValueTests
         Assert.Equal(25.0, CDbl(c.GetVal()))
     End Sub
 
+    <Fact>
+    Public Sub ApsmallFractionalMinStepKeepsGridValuesAndStepsOnce()
+        Place(GetType(apsmall), 3, 2)
+        c.MinStep = 0.1
+        For Each v In {3.0, 0.3, 10.0}
+            c.SetVal(v)
+            Assert.Equal(v, CDbl(c.GetVal()))
+        Next
+        c.SetVal(0.0)
+        For k = 1 To 6
+            Click(c, "btnUK1")
+        Next
+        Assert.Equal(0.6, CDbl(c.GetVal()))
+        c.MinStep = 0.01
+        c.SetVal(3.0)
+        Assert.Equal(3.0, CDbl(c.GetVal()))
+    End Sub
+
     <Theory>
     <InlineData(GetType(apc_big))>
     <InlineData(GetType(apc_small))>
@@ -105,6 +123,8 @@ Public Class GenericValueTests
 
     <Theory>
     <InlineData(GetType(apc_big))>
+    <InlineData(GetType(apc_small))>
+    <InlineData(GetType(apsmall))>
     Public Sub HoldRepeatsOneStepAnEventATick(ByVal kind As Type)
         Place(kind, 3, 0)
         c.Speed = 20
@@ -155,5 +175,7 @@ Public Class GenericValueTests
             Assert.True(last.Left >= Part(c, "tbK2").Right)
         End If
         Assert.InRange(DirectCast(c, Control).Width, last.Right - 3, last.Right + 3)
+        c.DigitsFrac = 0
+        Assert.False(point.Visible)
     End Sub
 End Class
