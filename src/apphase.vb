@@ -270,8 +270,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     ''' <summary>
-    ''' Returns whole degrees, not tenths as setphase takes. For the text 123.4 it returns 123. CInt
-    ''' rounds halves to the even number, so 12.5 gives 12.
+    ''' Returns tenths of a degree, the unit setphase takes: for the text 123.4 it returns 1234.
     ''' </summary>
     Public Function getphase() As Integer
         Dim s As String
@@ -284,7 +283,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
             s = "0"
         End If
         Dim d As Double = APConv.StrToD(s)
-        Return CInt(d)
+        Return CInt(d * 10)
     End Function
 
     'events

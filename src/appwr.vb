@@ -86,8 +86,6 @@ Public Class appwr
         End Get
         Set(ByVal sp As Integer)
             speed_int = sp
-            ' tHold, which repeats the thousands digit, is not covered here and keeps its own
-            ' interval.
             change_speed(speed_int)
         End Set
     End Property
@@ -124,6 +122,7 @@ Public Class appwr
         t_2_p.Interval = s
         t_3_m.Interval = s
         t_3_p.Interval = s
+        tHold.Interval = s
     End Sub
 
     Private Sub btnplusminus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnplusminus.Click
@@ -193,43 +192,16 @@ Public Class appwr
                 Dim i As Integer
                 i = CInt(sender.Text)
             End If
-            ' The value is built from the hundreds, tens and ones boxes only.
-            pwrs = txtdbm_2.Text + txtdbm_1.Text + txtdbm_0.Text
+            ' The value is built from all four digit boxes.
+            pwrs = txtdbm_3.Text + txtdbm_2.Text + txtdbm_1.Text + txtdbm_0.Text
             pwr = APConv.StrToD(pwrs)
             If btnplusminus.Text = "-" Then
                 pwr = -pwr
             End If
-            If pwr > maxpwr_int Then
-                ' The clamp rewrites the boxes only when the limit's text is one to three
-                ' characters long.
-                If APConv.ToStr(maxpwr_int).Length = 1 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = "0"
-                    txtdbm_0.Text = APConv.ToStr(maxpwr_int)(0)
-                ElseIf APConv.ToStr(maxpwr_int).Length = 2 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = APConv.ToStr(maxpwr_int)(0)
-                    txtdbm_0.Text = APConv.ToStr(maxpwr_int)(1)
-                ElseIf APConv.ToStr(maxpwr_int).Length = 3 Then
-                    txtdbm_2.Text = APConv.ToStr(maxpwr_int)(0)
-                    txtdbm_1.Text = APConv.ToStr(maxpwr_int)(1)
-                    txtdbm_0.Text = APConv.ToStr(maxpwr_int)(2)
-                End If
-            End If
-            If pwr < minpwr_int Then
-                If APConv.ToStr(minpwr_int).Length = 1 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = "0"
-                    txtdbm_0.Text = APConv.ToStr(minpwr_int)(0)
-                ElseIf APConv.ToStr(minpwr_int).Length = 2 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = APConv.ToStr(minpwr_int)(0)
-                    txtdbm_0.Text = APConv.ToStr(minpwr_int)(1)
-                ElseIf APConv.ToStr(minpwr_int).Length = 3 Then
-                    txtdbm_2.Text = APConv.ToStr(minpwr_int)(0)
-                    txtdbm_1.Text = APConv.ToStr(minpwr_int)(1)
-                    txtdbm_0.Text = APConv.ToStr(minpwr_int)(2)
-                End If
+            If pwr > maxpwr_int Or pwr < minpwr_int Then
+                ' setpwr writes the nearest limit, sign and digits, and raises pwrchange once.
+                setpwr(pwr)
+                Exit Sub
             End If
             RaiseEvent pwrchange()
         End If

@@ -205,37 +205,10 @@ Public Class appwr_v2
             If btnplusminus.Text = "-" Then
                 pwr = 0 - pwr
             End If
-            ' Writing digits here fires TextChanged with oks still True. send therefore runs again
-            ' for each changed box, and pwrchange can be raised more than once.
-            If (pwr > maxpwr_int) Then
-                If APConv.ToStr(maxpwr_int).Length = 1 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = "0"
-                    txtdbm_0.Text = APConv.ToStr(maxpwr_int)(0)
-                ElseIf APConv.ToStr(maxpwr_int).Length = 2 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = APConv.ToStr(maxpwr_int)(0)
-                    txtdbm_0.Text = APConv.ToStr(maxpwr_int)(1)
-                ElseIf APConv.ToStr(maxpwr_int).Length = 3 Then
-                    txtdbm_2.Text = APConv.ToStr(maxpwr_int)(0)
-                    txtdbm_1.Text = APConv.ToStr(maxpwr_int)(1)
-                    txtdbm_0.Text = APConv.ToStr(maxpwr_int)(2)
-                End If
-            End If
-            If (pwr < minpwr_int) Then
-                If APConv.ToStr(minpwr_int).Length = 1 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = "0"
-                    txtdbm_0.Text = APConv.ToStr(minpwr_int)(0)
-                ElseIf APConv.ToStr(minpwr_int).Length = 2 Then
-                    txtdbm_2.Text = "0"
-                    txtdbm_1.Text = APConv.ToStr(minpwr_int)(0)
-                    txtdbm_0.Text = APConv.ToStr(minpwr_int)(1)
-                ElseIf APConv.ToStr(minpwr_int).Length = 3 Then
-                    txtdbm_2.Text = APConv.ToStr(minpwr_int)(0)
-                    txtdbm_1.Text = APConv.ToStr(minpwr_int)(1)
-                    txtdbm_0.Text = APConv.ToStr(minpwr_int)(2)
-                End If
+            If (pwr > maxpwr_int) Or (pwr < minpwr_int) Then
+                ' setpwr writes the nearest limit, sign and digits, and raises pwrchange once.
+                setpwr(pwr)
+                Exit Sub
             End If
             RaiseEvent pwrchange()
         End If

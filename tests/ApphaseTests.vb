@@ -3,23 +3,34 @@ Public Class ApphaseTests
     Private ReadOnly changes As New Counter(c, "phasechange")
 
     <Fact>
+    Public Sub SetphaseAndGetphaseShareTenths()
+        c.setphase(1234)
+        Assert.Equal(1234, c.getphase())
+        c.setphase(c.getphase())
+        Assert.Equal(1234, c.getphase())
+        Assert.Equal(2, changes.Count)
+        c.setphase(3700)
+        Assert.Equal(0, c.getphase())
+    End Sub
+
+    <Fact>
     Public Sub EachDigitStepsAndWrapsPast360AndBelowZero()
         c.setphase(1230)
-        Dim ups = {"btndbmp_2", "btndbmp_1", "btndbmp_0"}
-        Dim after = {223, 133, 124}
-        For k = 0 To 2
+        Dim ups = {"btndbmp_2", "btndbmp_1", "btndbmp_0", "btndbmp_3"}
+        Dim after = {2230, 1330, 1240, 1231}
+        For k = 0 To 3
             Click(c, ups(k))
             Assert.Equal(after(k), c.getphase())
             Click(c, ups(k).Replace("p_", "m_"))
-            Assert.Equal(123, c.getphase())
+            Assert.Equal(1230, c.getphase())
         Next
-        Assert.Equal(7, changes.Count)
+        Assert.Equal(9, changes.Count)
         c.setphase(3550)
         Click(c, "btndbmp_0")
         Click(c, "btndbmp_1")
         Assert.Equal(0, c.getphase())
         Click(c, "btndbmm_1")
-        Assert.Equal(360, c.getphase())
+        Assert.Equal(3600, c.getphase())
     End Sub
 
     <Fact>
@@ -29,7 +40,7 @@ Public Class ApphaseTests
         Hold(c, "btndbmp_0", 500)
         Dim steps = changes.Count - 1
         Assert.InRange(steps, 3, 25)
-        Assert.Equal(10 + steps, c.getphase())
+        Assert.Equal(100 + 10 * steps, c.getphase())
         Pump(150)
         Assert.Equal(steps, changes.Count - 1)
     End Sub
@@ -38,7 +49,7 @@ Public Class ApphaseTests
     Public Sub TypedDigitIsTakenAndNonDigitWarns()
         c.setphase(1230)
         Type(c, "txtdbm_1", "4")
-        Assert.Equal(143, c.getphase())
+        Assert.Equal(1430, c.getphase())
         Assert.Equal(2, changes.Count)
         Assert.True(Warned(Sub() Type(c, "txtdbm_0", "-")))
         Assert.Equal("", Part(c, "txtdbm_0").Text)

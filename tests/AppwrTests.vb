@@ -66,12 +66,31 @@ Public Class AppwrTests
         Assert.InRange(steps, 3, 25)
         Assert.Equal(-10 * steps, c.getpwr())
         c.setpwr(-1500)
-        Hold(c, "btndbmp_3", 900, "")
+        Hold(c, "btndbmp_3", 300, "")
         Dim held = changes.Count
-        Assert.True(held > steps + 2)
+        Assert.InRange(held - steps - 2, 3, 15)
         c.stopHoldCounter()
         Pump(300)
         Assert.Equal(held, changes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TypedDigitsAndSignTogglesKeepTheLimits()
+        For Each start In {-1000, -1500}
+            c.setpwr(start)
+            Dim before = changes.Count
+            Click(c, "btnplusminus")
+            Assert.Equal(250, c.getpwr())
+            Assert.Equal("+", Part(c, "btnplusminus").Text)
+            Assert.Equal(before + 1, changes.Count)
+        Next
+        c.setpwr(0)
+        Type(c, "txtdbm_3", "9")
+        Assert.Equal(250, c.getpwr())
+        c.setpwr(-1000)
+        Type(c, "txtdbm_2", "9")
+        Assert.Equal(-1500, c.getpwr())
+        Assert.Equal("1", Part(c, "txtdbm_3").Text)
     End Sub
 
     <Fact>

@@ -55,6 +55,21 @@ Public Class AppwrV2Tests
     End Sub
 
     <Fact>
+    Public Sub TypedDigitsKeepTheLimits()
+        c.setpwr(-400)
+        Type(c, "txtdbm_2", "9")
+        Assert.Equal(-500, c.getpwr())
+        Assert.Equal(2, changes.Count)
+        c.minpwr = -50
+        c.setpwr(-40)
+        Assert.False(Warned(Sub() Type(c, "txtdbm_1", "9")))
+        Assert.Equal(-50, c.getpwr())
+        c.setpwr(140)
+        Type(c, "txtdbm_1", "9")
+        Assert.Equal(150, c.getpwr())
+    End Sub
+
+    <Fact>
     Public Sub TypedDigitIsTakenAndNonDigitWarns()
         c.setpwr(-100)
         Type(c, "txtdbm_0", "5")
