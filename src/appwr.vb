@@ -410,6 +410,10 @@ bad_pwr:
         stopHoldCounter()
     End Sub
 
+    Private Sub btndbm_3_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btndbmp_3.MouseLeave, btndbmm_3.MouseLeave
+        stopHoldCounter()
+    End Sub
+
     Private Sub btndbmp_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_2.MouseDown
         ' The counter is reset so that each press waits z ticks again before repeating.
         i = 0

@@ -58,7 +58,7 @@ Public Class AppwrTests
     End Sub
 
     <Fact>
-    Public Sub HoldRepeatsUntilReleasedAndStopHoldCounterEndsAThousandsRepeat()
+    Public Sub HoldRepeatsAndStopsOnReleaseLeaveOrStopHoldCounter()
         c.speed = 20
         c.setpwr(0)
         Hold(c, "btndbmm_1", 500)
@@ -70,7 +70,11 @@ Public Class AppwrTests
         Dim held = changes.Count
         Assert.InRange(held - steps - 2, 3, 15)
         c.stopHoldCounter()
-        Pump(300)
+        Pump(200)
+        Assert.Equal(held, changes.Count)
+        Hold(c, "btndbmm_3", 300, "OnMouseLeave")
+        held = changes.Count
+        Pump(200)
         Assert.Equal(held, changes.Count)
     End Sub
 
