@@ -35,12 +35,8 @@ Public Class ApdcTests
     Public Sub HoldRepeatsUntilThePointerLeaves()
         c.speed = 20
         c.setdc(50)
-        Hold(c, "btnm_1", 500, release:="OnMouseLeave")
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "btnm_1", "OnMouseLeave")
         Assert.Equal(5000 - steps, CInt(c.getdc().Replace(".", "")))
-        Pump(150)
-        Assert.Equal(steps, changes.Count - 1)
     End Sub
 
     <Fact>

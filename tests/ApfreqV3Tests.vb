@@ -40,12 +40,8 @@ Public Class ApfreqV3Tests
     Public Sub HoldRepeatsUntilReleased()
         c.speed = 20
         c.setf("100")
-        Hold(c, "Button16", 500)
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "Button16")
         Assert.Equal("00" & (100 + steps) & ".0", c.getfreq())
-        Pump(150)
-        Assert.Equal(steps, changes.Count - 1)
     End Sub
 
     <Fact>

@@ -39,15 +39,10 @@ Public Class ApfreqV4Tests
     Public Sub HoldRepeatsOneStepAnEventATickUntilReleased()
         c.speed = 20
         c.setf("010")
-        Hold(c, "Button16", 500)
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "Button16")
         Assert.Equal(10 + steps, CInt(c.getfreq()))
-        Pump(150)
-        Assert.Equal(steps, changes.Count - 1)
-        Hold(c, "Button15", 500, release:="OnMouseLeave")
-        Pump(150)
-        Assert.Equal(10 + steps - (changes.Count - 1 - steps), CInt(c.getfreq()))
+        Dim back = HeldSteps(c, changes, "Button15", "OnMouseLeave")
+        Assert.Equal(10 + steps - back, CInt(c.getfreq()))
     End Sub
 
     <Fact>

@@ -37,12 +37,8 @@ Public Class ApphaseTests
     Public Sub HoldRepeatsUntilReleased()
         c.speed = 20
         c.setphase(100)
-        Hold(c, "btndbmp_0", 500)
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "btndbmp_0")
         Assert.Equal(100 + 10 * steps, c.getphase())
-        Pump(150)
-        Assert.Equal(steps, changes.Count - 1)
     End Sub
 
     <Fact>

@@ -61,9 +61,7 @@ Public Class AppwrTests
     Public Sub HoldRepeatsAndStopsOnReleaseLeaveOrStopHoldCounter()
         c.speed = 20
         c.setpwr(0)
-        Hold(c, "btndbmm_1", 500)
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "btndbmm_1")
         Assert.Equal(-10 * steps, c.getpwr())
         c.setpwr(-1500)
         Hold(c, "btndbmp_3", 300, "")

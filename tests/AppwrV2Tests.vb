@@ -46,12 +46,8 @@ Public Class AppwrV2Tests
     Public Sub HoldRepeatsUntilThePointerLeaves()
         c.speed = 20
         c.setpwr(-400)
-        Hold(c, "btndbmp_1", 500, "OnMouseLeave")
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "btndbmp_1", "OnMouseLeave")
         Assert.Equal(-400 + 10 * steps, c.getpwr())
-        Pump(150)
-        Assert.Equal(steps, changes.Count - 1)
     End Sub
 
     <Fact>

@@ -100,12 +100,8 @@ Public Class FrequencyTests
         Place(kind)
         c.speed = 20
         c.SetVal(1999.0)
-        Hold(c, "btnU0", 500)
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "btnU0")
         Assert.Equal(1999.0 + steps, CDbl(c.GetVal()))
-        Pump(150)
-        Assert.Equal(steps, changes.Count - 1)
     End Sub
 
     <Theory>

@@ -129,12 +129,8 @@ Public Class GenericValueTests
         Place(kind, 3, 0)
         c.Speed = 20
         c.SetVal(100)
-        Hold(c, "btnU0", 500)
-        Dim steps = changes.Count - 1
-        Assert.InRange(steps, 3, 25)
+        Dim steps = HeldSteps(c, changes, "btnU0")
         Assert.Equal(100.0 + steps, CDbl(c.GetVal()))
-        Pump(150)
-        Assert.Equal(steps, changes.Count - 1)
     End Sub
 
     <Theory>

@@ -57,6 +57,20 @@ Public Module Ui
         If release <> "" Then Raise(b, release, e)
     End Sub
 
+    ''' <summary>
+    ''' Holds the button for 500 ms, checks that it repeated and that it stopped once let go, and
+    ''' returns the number of change events raised meanwhile.
+    ''' </summary>
+    Public Function HeldSteps(ByVal ctl As Control, ByVal changes As Counter, ByVal name As String, Optional ByVal release As String = "OnMouseUp") As Integer
+        Dim before = changes.Count
+        Hold(ctl, name, 500, release)
+        Dim steps = changes.Count - before
+        Assert.InRange(steps, 3, 25)
+        Pump(150)
+        Assert.Equal(before + steps, changes.Count)
+        Return steps
+    End Function
+
     Private Sub Raise(ByVal b As Control, ByVal method As String, ByVal e As EventArgs)
         GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b, New Object() {e})
     End Sub
