@@ -10,7 +10,7 @@ Public Class apfreq_v4
     Dim z As Integer = 3
     Public Event freqchange()
 
-    <System.ComponentModel.DefaultValue(3300000000)> _
+    <System.ComponentModel.DefaultValue(100.0)> _
     Public Property maxfreq() As Double
         Get
             Return maxfreq_int
@@ -19,7 +19,7 @@ Public Class apfreq_v4
             maxfreq_int = value
         End Set
     End Property
-    <System.ComponentModel.DefaultValue(1000)> _
+    <System.ComponentModel.DefaultValue(1.0)> _
     Public Property minfreq() As Double
         Get
             Return minfreq_int
@@ -103,7 +103,7 @@ ll:     MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         ' Cleared so that the three box writes below do not each raise freqchange; one send at the
         ' end reports the change once.
         oks = False
-        Dim formula As String = TextBox6.Text & TextBox7.Text & TextBox8.Text
+        Dim formula As String = TextBox6.Text.PadLeft(1, "0"c) & TextBox7.Text.PadLeft(1, "0"c) & TextBox8.Text.PadLeft(1, "0"c)
         Dim d As Double = APConv.StrToD(formula)
         Select Case send.Name
             Case "TextBox6"
@@ -134,7 +134,7 @@ ll:     MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     ''' </summary>
     Private Sub decrease(ByVal send As TextBox)
         oks = False
-        Dim formula As String = TextBox6.Text & TextBox7.Text & TextBox8.Text
+        Dim formula As String = TextBox6.Text.PadLeft(1, "0"c) & TextBox7.Text.PadLeft(1, "0"c) & TextBox8.Text.PadLeft(1, "0"c)
         Dim d As Double = 0
         d = APConv.StrToD(formula)
         Select Case send.Name
@@ -207,8 +207,8 @@ ll:     MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         End If
     End Sub
     Public Function getfreq() As String
-        ' Boxes may be empty, so "1", "" and "5" give "15".
-        Dim fq As String = TextBox6.Text & TextBox7.Text & TextBox8.Text
+        ' An empty box reads as 0, so "1", "" and "5" give "105".
+        Dim fq As String = TextBox6.Text.PadLeft(1, "0"c) & TextBox7.Text.PadLeft(1, "0"c) & TextBox8.Text.PadLeft(1, "0"c)
         Return fq
     End Function
     ''' <summary>

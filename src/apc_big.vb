@@ -577,14 +577,14 @@ Public Class apc_big
         ' Builds the string from the highest digit down, 11 integer characters then the separator
         ' then 5 fraction characters.
         For i = 0 To 10
-            strVal = strVal + tbInt(10 - i).Text
+            strVal = strVal + tbInt(10 - i).Text.PadLeft(1, "0"c)
         Next
 
         'Adauga separatorul
         strVal = strVal + APConv.DecimalSeparator
 
         For i = 0 To 4
-            strVal = strVal + tbFrac(i).Text
+            strVal = strVal + tbFrac(i).Text.PadLeft(1, "0"c)
         Next
 
         'Incearca sa faca conversia stringului
@@ -594,7 +594,9 @@ Public Class apc_big
             If btnSign.Text = "-" Then rez = -rez
         Catch ex As Exception
             'Nu se poate converti - rescrieti-l
+            OmitTbEvent = True
             Double2Ctrl(ValI)
+            OmitTbEvent = False
             'raporteaza greseala
             rez = ValI
             MsgBox("Enter numbers!!!", , "Attention!!!")
@@ -643,17 +645,17 @@ Public Class apc_big
             ElseIf Offset >= -MinStep And Offset < 0 Then
                 Offset = -MinStep
             ElseIf CLng(MinStep) <> 0 Then
-                ' The \ operator converts both sides to Long, and the CLng check keeps it from
-                ' dividing by zero when MinStep rounds to 0. This makes Offset = (Offset \
-                ' MinStep) * MinStep. With step 3, an offset of 10 becomes 9.
-                Offset -= Offset - (Offset \ MinStep) * MinStep
+                ' Cuts the offset to a whole number of steps, toward zero, when MinStep does not
+                ' round to 0. With step 3, an offset of 10 becomes 9.
+                Offset -= CDec(Offset) Mod CDec(MinStep)
             End If
             'Calculeaza noul offset
             NewVal = ValI + Offset
             If CLng(MinStep) <> 0 Then
-                ' Snaps the result to a multiple of the step. With step 2, 7 becomes 6. When
-                ' MinStep rounds to 0 (for example 0.25), no snapping happens.
-                NewVal -= NewVal - (NewVal \ MinStep) * MinStep
+                ' Snaps the result to a multiple of the step. With step 2, 7 becomes 6, and with
+                ' step 1.5, 4.5 stays. When MinStep rounds to 0 (for example 0.25), no snapping
+                ' happens.
+                NewVal -= CDec(NewVal) Mod CDec(MinStep)
             End If
         Else
             'Calculeaza noul offset

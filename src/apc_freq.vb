@@ -10,7 +10,7 @@ Public Class apc_freq
     Private val_int As Double = 0
     Private holddelay_int As Integer = 5
 
-    <System.ComponentModel.DefaultValue(6500000000L)> _
+    <System.ComponentModel.DefaultValue(20000000000.0)> _
     Public Property maxfreq() As Double
         Get
             Return maxfreq_int
@@ -65,7 +65,7 @@ Public Class apc_freq
     End Property
 
 
-    <System.ComponentModel.DefaultValue(0)> _
+    <System.ComponentModel.DefaultValue(3)> _
     Public Property DigitsFrac() As Integer
         Get
             Return digitsFrac_int
@@ -97,7 +97,7 @@ Public Class apc_freq
         End Set
     End Property
 
-    <System.ComponentModel.DefaultValue(3)> _
+    <System.ComponentModel.DefaultValue(5)> _
     Public Property HoldDelay() As Integer
         Get
             Return holddelay_int
@@ -247,13 +247,13 @@ Public Class apc_freq
         Dim i As Integer
 
         For i = 0 To 10
-            tmp &= tbInt(11 - i - 1).Text
+            tmp &= tbInt(11 - i - 1).Text.PadLeft(1, "0"c)
         Next
 
         tmp &= APConv.DecimalSeparator
 
         For i = 0 To 2
-            tmp &= tbFrac(i).Text
+            tmp &= tbFrac(i).Text.PadLeft(1, "0"c)
         Next
 
         Dim d As Double
@@ -262,7 +262,9 @@ Public Class apc_freq
             ' that value is returned.
             d = APConv.StrToD(tmp)
         Catch ex As Exception
+            OmitTbEvent = True
             Double2Ctrl(val_int)
+            OmitTbEvent = False
             d = val_int
             MsgBox("Enter numbers!!!", , "Attention!!!")
         End Try
@@ -314,16 +316,16 @@ Public Class apc_freq
                     ' CLng rounds first, so a MinStep that rounds to zero skips all
                     ' multiple-snapping and only the ±MinStep widening applies.
                     If CLng(Me.MinStep) <> 0 Then
-                        Offset -= (Offset - (CLng(Offset) \ CLng(Me.MinStep)) * Me.MinStep)
+                        Offset -= CDec(Offset) Mod CDec(Me.MinStep)
                     End If
                 End If
             End If
 
             newval = val_int + Offset
             If CLng(Me.MinStep) <> 0 Then
-                ' Snaps the new value to a multiple of MinStep using the rounded Long, which drops
-                ' any fraction. For example, 1010 + 25 = 1035 becomes 41 * 25 = 1025.
-                newval -= (newval - (CLng(newval) \ CLng(Me.MinStep)) * Me.MinStep)
+                ' Snaps the new value down to a multiple of MinStep. For example, 1010 + 25 = 1035
+                ' becomes 1025.
+                newval -= CDec(newval) Mod CDec(Me.MinStep)
             End If
         Else
             newval = val_int + Offset

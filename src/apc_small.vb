@@ -458,11 +458,11 @@ Public Class apc_small
         ' Reads all 11 integer boxes from tb10 down to tb0, hidden ones included. Digits beyond
         ' DigitsInt still count in the value.
         For i = 0 To 10 Step 1
-            Str &= tbInt(MAX_DIGITS - i - 1).Text()
+            Str &= tbInt(MAX_DIGITS - i - 1).Text().PadLeft(1, "0"c)
         Next i
         Str = Str & APConv.DecimalSeparator
         For i = 0 To 5 Step 1
-            Str = Str & tbFrac(i).Text()
+            Str = Str & tbFrac(i).Text().PadLeft(1, "0"c)
         Next i
         Try
             Ret = APConv.StrToD(Str)
@@ -473,7 +473,9 @@ Public Class apc_small
         Catch ex As Exception
             ' On unparsable text, the boxes are rewritten from the last good ValI, and that value
             ' is returned unchanged.
+            OmitTbEvent = True
             Double2Ctrl(ValI)
+            OmitTbEvent = False
             Ret = ValI
             MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         End Try
@@ -526,19 +528,18 @@ Public Class apc_small
                     Offset = -MinStep
                 ElseIf CLng(MinStep) Then
                     ' MinStep above 0.5 only: the offset is cut to a whole number of steps, toward
-                    ' zero. With MinStep 3, the tens button (10) becomes 10 \ 3 * 3 = 9. With
+                    ' zero. With MinStep 3, the tens button (10) becomes 10 - 10 Mod 3 = 9. With
                     ' MinStep 30, the hundreds button becomes 90. At 0.5 or less, CLng(MinStep) is
                     ' 0, so this and the snapping below are skipped.
-                    Offset -= Offset - ((CLng(Offset) \ CLng(MinStep)) * MinStep)
+                    Offset -= CDec(Offset) Mod CDec(MinStep)
                 End If
             End If
 
             NewVal = (ValI + Offset)
             If CLng(MinStep) Then
-                ' Snaps the result to a multiple of MinStep, toward zero, after rounding it to a
-                ' whole number. With MinStep 5, 12 becomes 10, 12.6 becomes 13 and then 10, and
-                ' -12 becomes -10.
-                NewVal -= NewVal - ((CLng(NewVal) \ CLng(MinStep)) * MinStep)
+                ' Snaps the result to a multiple of MinStep, toward zero. With MinStep 5, 12 and
+                ' 12.6 become 10, and -12 becomes -10. With MinStep 1.5, 4.5 stays.
+                NewVal -= CDec(NewVal) Mod CDec(MinStep)
             End If
         Else
             NewVal = (ValI + Offset)

@@ -185,7 +185,7 @@ Public Class apdc
             End If
             ' Digits are joined most significant first, so 0,5,0,0 gives "0500", which is 500 or
             ' 5.00 percent.
-            s = txtpulse_4.Text & txtpulse_3.Text & txtpulse_2.Text & txtpulse_1.Text
+            s = txtpulse_4.Text.PadLeft(1, "0"c) & txtpulse_3.Text.PadLeft(1, "0"c) & txtpulse_2.Text.PadLeft(1, "0"c) & txtpulse_1.Text.PadLeft(1, "0"c)
 
             v = APConv.StrToD(s)
 
@@ -282,7 +282,7 @@ l0:
         Dim h As Int32
 
 
-        s = txtpulse_4.Text & txtpulse_3.Text & txtpulse_2.Text & txtpulse_1.Text
+        s = txtpulse_4.Text.PadLeft(1, "0"c) & txtpulse_3.Text.PadLeft(1, "0"c) & txtpulse_2.Text.PadLeft(1, "0"c) & txtpulse_1.Text.PadLeft(1, "0"c)
 
         ' The value is read back from the boxes, so any edit to the boxes counts toward the step.
         h = APConv.StrToI32(s)
@@ -342,7 +342,7 @@ l0:
         Dim h As Int32
 
 
-        s = txtpulse_4.Text & txtpulse_3.Text & txtpulse_2.Text & txtpulse_1.Text
+        s = txtpulse_4.Text.PadLeft(1, "0"c) & txtpulse_3.Text.PadLeft(1, "0"c) & txtpulse_2.Text.PadLeft(1, "0"c) & txtpulse_1.Text.PadLeft(1, "0"c)
 
         h = APConv.StrToI32(s)
 
@@ -462,7 +462,7 @@ l0:
         Dim s As String
 
 
-        s = txtpulse_4.Text & txtpulse_3.Text & "." & txtpulse_2.Text & txtpulse_1.Text
+        s = txtpulse_4.Text.PadLeft(1, "0"c) & txtpulse_3.Text.PadLeft(1, "0"c) & "." & txtpulse_2.Text.PadLeft(1, "0"c) & txtpulse_1.Text.PadLeft(1, "0"c)
 
         If s.StartsWith("0") Then
             s = s.Remove(0, 1)

@@ -5,7 +5,7 @@ Imports System.ComponentModel
 ''' </summary>
 Public Class apfreq_v2
     Private maxfreq_int As Double = 20000000000.0#
-    <DefaultValue(6500000000)> _
+    <DefaultValue(20000000000.0)> _
     Property maxfreq() As Double
         Get
             Return maxfreq_int
@@ -59,7 +59,7 @@ Public Class apfreq_v2
         End Set
     End Property
     Private digitsFrac_int As Integer = 3
-    <DefaultValue(0)> _
+    <DefaultValue(3)> _
     Public Property DigitsFrac() As Integer
         Get
             Return digitsFrac_int
@@ -94,7 +94,7 @@ Public Class apfreq_v2
         End Set
     End Property
     Private holddelay_int As Integer = 5
-    <DefaultValue(3)> _
+    <DefaultValue(5)> _
     Property HoldDelay() As Integer
         Get
             Return holddelay_int
@@ -231,17 +231,19 @@ Public Class apfreq_v2
     Private Function Ctrl2Double() As Double
         Dim s As String = ""
         For i = 0 To 10
-            s &= tbInt(11 - i - 1).Text
+            s &= tbInt(11 - i - 1).Text.PadLeft(1, "0"c)
         Next
         s &= APConv.DecimalSeparator
         For i = 0 To 2
-            s &= tbFrac(i).Text
+            s &= tbFrac(i).Text.PadLeft(1, "0"c)
         Next
         Dim r As Double
         Try
             r = APConv.StrToD(s)
         Catch ex As Exception
+            OmitTbEvent = True
             Double2Ctrl(val_int)
+            OmitTbEvent = False
             r = val_int
             MsgBox("Enter numbers!!!", vbOKOnly, "Attention!!!")
         End Try
@@ -322,10 +324,10 @@ Public Class apfreq_v2
     End Function
 
     Public Sub setf(ByVal fq As String, Optional ByVal silent As Boolean = False)
-        OmitTbEvent = True
-        ' Parse errors from APConv.StrToD are not caught here and reach the caller, with
-        ' OmitTbEvent left True.
+        ' Parse errors from APConv.StrToD are not caught here and reach the caller, before
+        ' OmitTbEvent is set.
         val_int = APConv.StrToD(fq)
+        OmitTbEvent = True
         AddOffset(0)
         OmitTbEvent = False
         If (Not silent) Then send()

@@ -14,10 +14,10 @@ Public Event freqchange()
 #Region "Properties"
 
     ''' <summary>
-    ''' DefaultValue only tells the designer which value it can omit from generated code; the field
-    ''' still starts at 99999.9.
+    ''' DefaultValue tells the designer which value it can omit from generated code, so it is the
+    ''' field's starting value, 99999.9.
     ''' </summary>
-    <System.ComponentModel.DefaultValue(3300000000)> _
+    <System.ComponentModel.DefaultValue(99999.9)> _
   Public Property maxfreq() As Double
 
         Get
@@ -34,9 +34,9 @@ Public Event freqchange()
     End Property
 
     ''' <summary>
-    ''' DefaultValue only affects designer serialization; the field still starts at 0.1.
+    ''' DefaultValue only affects designer serialization and matches the field's start, 0.1.
     ''' </summary>
-    <System.ComponentModel.DefaultValue(1000)> _
+    <System.ComponentModel.DefaultValue(0.1)> _
     Public Property minfreq() As Double
 
         Get
@@ -211,7 +211,7 @@ L0:
         ' nothing and freqchange is raised once, by the final send call.
         oks = False
 
-        s = TextBox4.Text + TextBox5.Text + TextBox6.Text + TextBox7.Text + TextBox8.Text + APConv.DecimalSeparator + TextBox9.Text
+        s = TextBox4.Text.PadLeft(1, "0"c) + TextBox5.Text.PadLeft(1, "0"c) + TextBox6.Text.PadLeft(1, "0"c) + TextBox7.Text.PadLeft(1, "0"c) + TextBox8.Text.PadLeft(1, "0"c) + APConv.DecimalSeparator + TextBox9.Text.PadLeft(1, "0"c)
 
         freq = APConv.StrToD(s)
 
@@ -375,8 +375,8 @@ L0:
 
         oks = False
 
-        temp_s = TextBox4.Text + TextBox5.Text + TextBox6.Text + TextBox7.Text + TextBox8.Text + APConv.DecimalSeparator + 
-                 TextBox9.Text
+        temp_s = TextBox4.Text.PadLeft(1, "0"c) + TextBox5.Text.PadLeft(1, "0"c) + TextBox6.Text.PadLeft(1, "0"c) + TextBox7.Text.PadLeft(1, "0"c) + TextBox8.Text.PadLeft(1, "0"c) + APConv.DecimalSeparator + 
+                 TextBox9.Text.PadLeft(1, "0"c)
 
         freq = 0 'delete all
 
@@ -609,8 +609,8 @@ L0:
 
             If fq.Contains(APConv.DecimalSeparator) Then
                 ' Only the first decimal digit is kept, truncated rather than rounded: "123.45"
-                ' shows 00123 with tenths 4.
-                d = fq.Substring(fq.IndexOf(APConv.DecimalSeparator) + 1)
+                ' shows 00123 with tenths 4, and "123." shows tenths 0.
+                d = fq.Substring(fq.IndexOf(APConv.DecimalSeparator) + 1).PadRight(1, "0"c)
                 fq = fq.Remove(fq.IndexOf(APConv.DecimalSeparator))
                 TextBox9.Text = d(0)
             Else
@@ -685,8 +685,8 @@ L0:
     Public Function getfreq() As String
         Dim temp As String
         ' Text as displayed, with APConv.DecimalSeparator between the whole digits and tenths. A
-        ' box left empty adds nothing, so the string can be shorter than seven characters.
-        temp = TextBox4.Text + TextBox5.Text + TextBox6.Text + TextBox7.Text + TextBox8.Text + APConv.DecimalSeparator + TextBox9.Text
+        ' box left empty reads as 0.
+        temp = TextBox4.Text.PadLeft(1, "0"c) + TextBox5.Text.PadLeft(1, "0"c) + TextBox6.Text.PadLeft(1, "0"c) + TextBox7.Text.PadLeft(1, "0"c) + TextBox8.Text.PadLeft(1, "0"c) + APConv.DecimalSeparator + TextBox9.Text.PadLeft(1, "0"c)
         Return temp
     End Function
 

@@ -126,7 +126,7 @@ Public Class apphase
             Dim s As String
             ' The range check covers whole degrees only, because the tenths box is not part of s.
             ' Example: boxes 3, 6, 1 give 361, which is past 360 and resets the boxes to 000.
-            s = txtdbm_2.Text + txtdbm_1.Text + txtdbm_0.Text
+            s = txtdbm_2.Text.PadLeft(1, "0"c) + txtdbm_1.Text.PadLeft(1, "0"c) + txtdbm_0.Text.PadLeft(1, "0"c)
             Dim dv As Double = APConv.StrToD(s)
             If dv > 360 Then
                 ' With oks True, each of these assignments re-enters send through TextChanged, so
@@ -159,7 +159,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         ' raises one phasechange.
         oks = False
         Dim s As String
-        s = txtdbm_2.Text + txtdbm_1.Text + txtdbm_0.Text + txtdbm_3.Text
+        s = txtdbm_2.Text.PadLeft(1, "0"c) + txtdbm_1.Text.PadLeft(1, "0"c) + txtdbm_0.Text.PadLeft(1, "0"c) + txtdbm_3.Text.PadLeft(1, "0"c)
         ' This local i hides the hold counter field.
         Dim i As Int32 = APConv.StrToI32(s)
         i += val
@@ -198,7 +198,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     Private Sub decreasedb(ByVal val As Integer)
         oks = False
         Dim s As String
-        s = txtdbm_2.Text + txtdbm_1.Text + txtdbm_0.Text + txtdbm_3.Text
+        s = txtdbm_2.Text.PadLeft(1, "0"c) + txtdbm_1.Text.PadLeft(1, "0"c) + txtdbm_0.Text.PadLeft(1, "0"c) + txtdbm_3.Text.PadLeft(1, "0"c)
         Dim i As Int32 = APConv.StrToI32(s)
         i -= val
         ' Below 0 the value jumps to 360.0: 5.0 minus 10.0 gives 360.0.
@@ -274,7 +274,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     ''' </summary>
     Public Function getphase() As Integer
         Dim s As String
-        s = txtdbm_2.Text + txtdbm_1.Text + txtdbm_0.Text + APConv.DecimalSeparator + txtdbm_3.Text
+        s = txtdbm_2.Text.PadLeft(1, "0"c) + txtdbm_1.Text.PadLeft(1, "0"c) + txtdbm_0.Text.PadLeft(1, "0"c) + APConv.DecimalSeparator + txtdbm_3.Text.PadLeft(1, "0"c)
         ' One leading zero is dropped, so 012.5 becomes 12.5.
         If s.StartsWith("0") Then
             s = s.Remove(0, 1)

@@ -193,7 +193,7 @@ Public Class appwr
                 i = CInt(sender.Text)
             End If
             ' The value is built from all four digit boxes.
-            pwrs = txtdbm_3.Text + txtdbm_2.Text + txtdbm_1.Text + txtdbm_0.Text
+            pwrs = txtdbm_3.Text.PadLeft(1, "0"c) + txtdbm_2.Text.PadLeft(1, "0"c) + txtdbm_1.Text.PadLeft(1, "0"c) + txtdbm_0.Text.PadLeft(1, "0"c)
             pwr = APConv.StrToD(pwrs)
             If btnplusminus.Text = "-" Then
                 pwr = -pwr
@@ -259,7 +259,7 @@ bad_pwr:
         Dim pwr As String
         ' The text reads as a sign followed by four digits, for example "-0125", so this returns
         ' -125.
-        Dim pwrs() As String = {btnplusminus.Text, txtdbm_3.Text, txtdbm_2.Text, txtdbm_1.Text, txtdbm_0.Text}
+        Dim pwrs() As String = {btnplusminus.Text, txtdbm_3.Text.PadLeft(1, "0"c), txtdbm_2.Text.PadLeft(1, "0"c), txtdbm_1.Text.PadLeft(1, "0"c), txtdbm_0.Text.PadLeft(1, "0"c)}
         pwr = String.Concat(pwrs)
         Return APConv.StrToI32(pwr)
     End Function

@@ -200,7 +200,7 @@ Public Class appwr_v2
                 val = CType(sender.Text, Integer)
             End If
 
-            Dim st As String = txtdbm_2.Text & txtdbm_1.Text & txtdbm_0.Text
+            Dim st As String = txtdbm_2.Text.PadLeft(1, "0"c) & txtdbm_1.Text.PadLeft(1, "0"c) & txtdbm_0.Text.PadLeft(1, "0"c)
             Dim pwr As Double = APConv.StrToD(st)
             If btnplusminus.Text = "-" Then
                 pwr = 0 - pwr
@@ -246,7 +246,7 @@ L0:
         oks = False
         ' The string is built from the hundreds, tens and units boxes in that order. Only three
         ' digits fit, so the limits must stay within ±999 for a value to show whole.
-        Dim a As String = txtdbm_2.Text & txtdbm_1.Text & txtdbm_0.Text
+        Dim a As String = txtdbm_2.Text.PadLeft(1, "0"c) & txtdbm_1.Text.PadLeft(1, "0"c) & txtdbm_0.Text.PadLeft(1, "0"c)
         Dim no As Integer = APConv.StrToI32(a)
         If btnplusminus.Text = "-" Then
             no = -no
@@ -303,7 +303,7 @@ L0:
 
     Private Sub decreasedb(ByVal val As Integer)
         oks = False
-        Dim a As String = txtdbm_2.Text & txtdbm_1.Text & txtdbm_0.Text
+        Dim a As String = txtdbm_2.Text.PadLeft(1, "0"c) & txtdbm_1.Text.PadLeft(1, "0"c) & txtdbm_0.Text.PadLeft(1, "0"c)
         Dim no As Integer = APConv.StrToI32(a)
         If btnplusminus.Text = "-" Then
             no = -no
@@ -408,7 +408,7 @@ L0:
     End Sub
 
     Public Function getpwr() As Integer
-        Dim pwr As String = txtdbm_2.Text & txtdbm_1.Text & txtdbm_0.Text
+        Dim pwr As String = txtdbm_2.Text.PadLeft(1, "0"c) & txtdbm_1.Text.PadLeft(1, "0"c) & txtdbm_0.Text.PadLeft(1, "0"c)
         ' One leading zero is dropped, and boxes that are all empty read as 0.
         If pwr.StartsWith("0") Then
             pwr = pwr.Remove(0, 1)

@@ -380,18 +380,20 @@ Public Class apsmall
         For n = 0 To 9
             ' All ten integer boxes and all five fractional boxes are read, hidden ones included.
             ' The value therefore depends on the limits, not on DigitsInt or DigitsFrac.
-            str &= tbInt(9 - n).Text
+            str &= tbInt(9 - n).Text.PadLeft(1, "0"c)
         Next n
         str &= APConv.DecimalSeparator
         For n = 0 To 4
-            str &= tbFrac(n).Text
+            str &= tbFrac(n).Text.PadLeft(1, "0"c)
         Next n
         Try
             Val = APConv.StrToD(str)
             If btnSign.Text = "-" Then Val = -Val
         Catch ex As Exception
             ' Rewrites the boxes from the last good value and returns that value.
+            OmitTbEvent = True
             Double2Ctrl(ValI)
+            OmitTbEvent = False
             Val = ValI
             MsgBox("Enter numbers!!!", vbOKOnly, "Attention!!!")
         End Try

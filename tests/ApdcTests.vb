@@ -60,6 +60,11 @@ Public Class ApdcTests
         Assert.Equal("", Part(c, "txtpulse_1").Text)
         Assert.True(Warned(Sub() Type(c, "txtpulse_4", "a")))
         Assert.Equal("", Part(c, "txtpulse_4").Text)
+        c.setdc(12.34)
+        Type(c, "txtpulse_3", "")
+        Assert.Equal("10.34", c.getdc())
+        Click(c, "btnp_1")
+        Assert.Equal("10.35", c.getdc())
     End Sub
 
     <Fact>

@@ -13,6 +13,8 @@ Public Class ApfreqV3Tests
         Assert.Equal("99999.9", c.getfreq())
         c.setf("x")
         Assert.Equal("00000.1", c.getfreq())
+        c.setf("123.")
+        Assert.Equal("00123.0", c.getfreq())
     End Sub
 
     <Fact>
@@ -50,8 +52,10 @@ Public Class ApfreqV3Tests
         Type(c, "TextBox9", "7")
         Assert.Equal("01234.7", c.getfreq())
         Assert.Equal(2, changes.Count)
-        Assert.True(Warned(Sub() Type(c, "TextBox5", "?")))
-        Assert.Equal("0234.7", c.getfreq())
+        Assert.True(Warned(Sub() Type(c, "TextBox7", "?")))
+        Assert.Equal("01204.7", c.getfreq())
+        Click(c, "Button16")
+        Assert.Equal("01205.7", c.getfreq())
     End Sub
 
     <Fact>

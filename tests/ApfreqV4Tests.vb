@@ -52,7 +52,9 @@ Public Class ApfreqV4Tests
         Assert.Equal("030", c.getfreq())
         Assert.Equal(2, changes.Count)
         Assert.True(Warned(Sub() Type(c, "TextBox8", "x")))
-        Assert.Equal("03", c.getfreq())
+        Assert.Equal("030", c.getfreq())
+        Click(c, "Button14")
+        Assert.Equal("040", c.getfreq())
     End Sub
 
     <Fact>

@@ -49,6 +49,9 @@ Public Class ApphaseTests
         Assert.Equal(2, changes.Count)
         Assert.True(Warned(Sub() Type(c, "txtdbm_0", "-")))
         Assert.Equal("", Part(c, "txtdbm_0").Text)
+        Assert.Equal(1400, c.getphase())
+        Click(c, "btndbmp_2")
+        Assert.Equal(2400, c.getphase())
     End Sub
 
     <Fact>

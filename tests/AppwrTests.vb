@@ -103,6 +103,7 @@ Public Class AppwrTests
         Assert.Equal(2, changes.Count)
         Assert.True(Warned(Sub() Type(c, "txtdbm_0", "e")))
         Assert.Equal("", Part(c, "txtdbm_0").Text)
+        Assert.Equal(-150, c.getpwr())
     End Sub
 
     <Fact>

@@ -71,8 +71,11 @@ Public Class AppwrV2Tests
         Type(c, "txtdbm_0", "5")
         Assert.Equal(-105, c.getpwr())
         Assert.Equal(2, changes.Count)
-        Assert.True(Warned(Sub() Type(c, "txtdbm_2", ".")))
-        Assert.Equal("", Part(c, "txtdbm_2").Text)
+        Assert.True(Warned(Sub() Type(c, "txtdbm_1", ".")))
+        Assert.Equal("", Part(c, "txtdbm_1").Text)
+        Assert.Equal(-105, c.getpwr())
+        Click(c, "btndbmp_2")
+        Assert.Equal(-5, c.getpwr())
     End Sub
 
     <Fact>

@@ -60,6 +60,9 @@ Public Class FrequencyTests
         c.MinStep = 25
         c.SetVal(1035.0)
         Assert.Equal(1025.0, CDbl(c.GetVal()))
+        c.MinStep = 1.5
+        c.SetVal(1003.5)
+        Assert.Equal(1003.5, CDbl(c.GetVal()))
     End Sub
 
     <Fact>
@@ -115,6 +118,11 @@ Public Class FrequencyTests
         Assert.Equal(2, changes.Count)
         Assert.True(Warned(Sub() Type(c, "tbK2", "#")))
         Assert.Equal("8", Part(c, "tbK2").Text)
+        Assert.Equal(3, changes.Count)
+        Type(c, "tb4", "")
+        Assert.Equal(109456.789, CDbl(c.GetVal()))
+        Click(c, "btnU0")
+        Assert.Equal(109457.789, CDbl(c.GetVal()), 6)
     End Sub
 
     <Theory>

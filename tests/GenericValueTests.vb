@@ -67,6 +67,9 @@ Public Class GenericValueTests
         Assert.Equal(15.0, CDbl(c.GetVal()))
         Click(c, "btnU1")
         Assert.Equal(25.0, CDbl(c.GetVal()))
+        c.MinStep = 1.5
+        c.SetVal(4.5)
+        Assert.Equal(4.5, CDbl(c.GetVal()))
     End Sub
 
     <Fact>
@@ -146,6 +149,11 @@ Public Class GenericValueTests
         Assert.True(Warned(Sub() Type(c, "tb0", "z")))
         Assert.Equal("3", Part(c, "tb0").Text)
         Assert.Equal(153.0, CDbl(c.GetVal()))
+        Assert.Equal(3, changes.Count)
+        Type(c, "tb1", "")
+        Assert.Equal(103.0, CDbl(c.GetVal()))
+        Click(c, "btnU0")
+        Assert.Equal(104.0, CDbl(c.GetVal()))
     End Sub
 
     <Theory>
