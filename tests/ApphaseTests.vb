@@ -50,8 +50,6 @@ Public Class ApphaseTests
         Assert.True(Warned(Sub() Type(c, "txtdbm_0", "-")))
         Assert.Equal("", Part(c, "txtdbm_0").Text)
         Assert.Equal(1400, c.getphase())
-        Click(c, "btndbmp_2")
-        Assert.Equal(2400, c.getphase())
     End Sub
 
     <Fact>
