@@ -409,12 +409,9 @@ L0:
 
     Public Function getpwr() As Integer
         Dim pwr As String = txtdbm_2.Text.PadLeft(1, "0"c) & txtdbm_1.Text.PadLeft(1, "0"c) & txtdbm_0.Text.PadLeft(1, "0"c)
-        ' One leading zero is dropped, and boxes that are all empty read as 0.
+        ' One leading zero is dropped; empty boxes read as 0.
         If pwr.StartsWith("0") Then
             pwr = pwr.Remove(0, 1)
-        End If
-        If pwr = "" Then
-            pwr = "0"
         End If
         Dim ret As Double = APConv.StrToD(pwr)
         If btnplusminus.Text = "-" Then

@@ -1,16 +1,10 @@
 Public Class CommonTests
+    Public Shared ReadOnly Property Controls As New TheoryData(Of Type) From {
+        GetType(apfreq_v4), GetType(apfreq_v3), GetType(apdc), GetType(apphase), GetType(appwr), GetType(appwr_v2),
+        GetType(apc_big), GetType(apc_small), GetType(apsmall), GetType(apc_freq), GetType(apfreq_v2)}
+
     <Theory>
-    <InlineData(GetType(apfreq_v4))>
-    <InlineData(GetType(apfreq_v3))>
-    <InlineData(GetType(apdc))>
-    <InlineData(GetType(apphase))>
-    <InlineData(GetType(appwr))>
-    <InlineData(GetType(appwr_v2))>
-    <InlineData(GetType(apc_big))>
-    <InlineData(GetType(apc_small))>
-    <InlineData(GetType(apsmall))>
-    <InlineData(GetType(apc_freq))>
-    <InlineData(GetType(apfreq_v2))>
+    <MemberData(NameOf(Controls))>
     Public Sub CreatedWithBoxesAndButtonImages(ByVal type As Type)
         Dim ctl = Host(type)
         Dim boxes = ctl.Controls.OfType(Of TextBox)().Where(Function(b) b.Visible).ToList()
@@ -25,17 +19,7 @@ Public Class CommonTests
     ''' new control starts with, or a designer setting equal to it is lost at run time.
     ''' </summary>
     <Theory>
-    <InlineData(GetType(apfreq_v4))>
-    <InlineData(GetType(apfreq_v3))>
-    <InlineData(GetType(apdc))>
-    <InlineData(GetType(apphase))>
-    <InlineData(GetType(appwr))>
-    <InlineData(GetType(appwr_v2))>
-    <InlineData(GetType(apc_big))>
-    <InlineData(GetType(apc_small))>
-    <InlineData(GetType(apsmall))>
-    <InlineData(GetType(apc_freq))>
-    <InlineData(GetType(apfreq_v2))>
+    <MemberData(NameOf(Controls))>
     Public Sub DesignerDefaultsAreTheStartingValues(ByVal type As Type)
         Dim ctl = Host(type)
         Dim lost As New List(Of String)
