@@ -38,9 +38,9 @@ Public Class apc_big
         Set(ByVal value As Double)
             MaxValI = value
             ' A new limit is applied to the current value at once, but no ValueChanged is raised.
-            omitTbEvent = True
-            addOffset(0)
-            omitTbEvent = False
+            OmitTbEvent = True
+            AddOffset(0)
+            OmitTbEvent = False
         End Set
     End Property
 
@@ -53,9 +53,9 @@ Public Class apc_big
 
         Set(ByVal value As Double)
             MinValI = value
-            omitTbEvent = True
-            addOffset(0)
-            omitTbEvent = False
+            OmitTbEvent = True
+            AddOffset(0)
+            OmitTbEvent = False
         End Set
     End Property
 
@@ -66,9 +66,9 @@ Public Class apc_big
         End Get
         Set(ByVal value As Double)
             MinStepI = value
-            omitTbEvent = True
-            addOffset(0)
-            omitTbEvent = False
+            OmitTbEvent = True
+            AddOffset(0)
+            OmitTbEvent = False
         End Set
     End Property
 
@@ -88,7 +88,7 @@ Public Class apc_big
 
         Set(ByVal value As Integer)
             DigitsIntI = value
-            reshape()
+            Reshape()
         End Set
     End Property
 
@@ -101,7 +101,7 @@ Public Class apc_big
 
         Set(ByVal value As Integer)
             DigitsFracI = value
-            reshape()
+            Reshape()
         End Set
     End Property
 
@@ -114,7 +114,7 @@ Public Class apc_big
 
         Set(ByVal value As Boolean)
             DigitGroupI = value
-            reshape()
+            Reshape()
         End Set
     End Property
 
@@ -125,7 +125,7 @@ Public Class apc_big
         End Get
         Set(ByVal value As Boolean)
             UseSignI = value
-            reshape()
+            Reshape()
         End Set
     End Property
 
@@ -172,7 +172,7 @@ Public Class apc_big
         End Get
         Set(ByVal value As String)
             UnitI = value
-            reshape()
+            Reshape()
         End Set
     End Property
 
@@ -183,7 +183,7 @@ Public Class apc_big
         End Get
         Set(ByVal value As Boolean)
             UseUnitI = value
-            reshape()
+            Reshape()
         End Set
     End Property
 
@@ -281,7 +281,7 @@ Public Class apc_big
 
         lblpoint.Visible = False
 
-        reshape()
+        Reshape()
 
         'Permite trimiterea inapoi de evenimente
         InitDone = True
@@ -350,9 +350,9 @@ Public Class apc_big
         'Corecteaza dimensiunea obiectului
         Me.Size = New Size(x, Me.Size.Height)
         ' Re-applies limits and step and redraws the digits after every layout change.
-        omitTbEvent = True
-        addOffset(0)
-        omitTbEvent = False
+        OmitTbEvent = True
+        AddOffset(0)
+        OmitTbEvent = False
     End Sub
     Private Sub setDigitIntX(ByVal Digit As Integer, ByVal x As Integer)
         btnUpInt(Digit).Location = New Point(x, btnUpInt(Digit).Location.Y)
@@ -419,7 +419,7 @@ Public Class apc_big
         'Adauga offset-ul la valoarea curenta
         OmitTbEvent = True
         ' ValueChanged is raised even when clamping leaves the value unchanged.
-        addOffset(offset)
+        AddOffset(offset)
         OmitTbEvent = False
         'Trimite semnalul
         send()
@@ -441,7 +441,7 @@ Public Class apc_big
         ' The value is re-clamped, and Double2Ctrl rewrites btnSign.Text from the result, so with
         ' MinVal 0 the sign returns to "+".
         ValI = -ValI
-        addOffset(0)
+        AddOffset(0)
         OmitTbEvent = False
         send()
     End Sub
@@ -493,7 +493,7 @@ Public Class apc_big
         Else
             'Adauga offset-ul la valoarea curenta
             OmitTbEvent = True
-            addOffset(HoldDelta)
+            AddOffset(HoldDelta)
             OmitTbEvent = False
             'Trimite semnalul
             send()
@@ -693,7 +693,7 @@ Public Class apc_big
     Public Sub SetVal(ByVal Val As Double, Optional ByVal silent As Boolean = False)
         OmitTbEvent = True
         ValI = Val
-        addOffset(0)
+        AddOffset(0)
         OmitTbEvent = False
         If Not silent Then
             'Trimite semnalul
