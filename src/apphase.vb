@@ -396,7 +396,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         t_3_m.Stop()
     End Sub
 
-    Private Sub apdc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub apphase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub btndbmp_2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btndbmp_2.MouseLeave

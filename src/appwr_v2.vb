@@ -537,7 +537,7 @@ L0:
         t_3_m.Stop()
     End Sub
 
-    Private Sub apdc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub appwr_v2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub
