@@ -6,8 +6,8 @@ Public Class apfreq_v4
     ''' <summary>
     ''' Hold counter shared by all six timers. It is reset on every MouseDown.
     ''' </summary>
-    Dim i As Integer
-    Dim z As Integer = 3
+    Dim hold_count As Integer
+    Dim wait_int As Integer = 3
     Public Event freqchange()
 
     <System.ComponentModel.DefaultValue(100.0)> _
@@ -41,10 +41,10 @@ Public Class apfreq_v4
     <System.ComponentModel.DefaultValue(3)> _
     Public Property wait() As Integer
         Get
-            Return z
+            Return wait_int
         End Get
         Set(ByVal value As Integer)
-            z = value
+            wait_int = value
         End Set
     End Property
     ''' <summary>
@@ -212,90 +212,90 @@ ll:     MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         Return fq
     End Function
     ''' <summary>
-    ''' While a button is held, the first z + 1 ticks only count in i, and each later tick steps
-    ''' once. With wait 3 and speed 100, stepping starts at about 500 ms.
+    ''' While a button is held, the first wait + 1 ticks only count in hold_count, and each later
+    ''' tick steps once. With wait 3 and speed 100, stepping starts at about 500 ms.
     ''' </summary>
     Private Sub t_4_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox6)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_4_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox6)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_3_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox7)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_3_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox7)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_2_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox8)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_2_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox8)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub Button12_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button12.MouseDown
         ' The Click handler still makes the first step on release, so a short press steps exactly
         ' once.
-        i = 0
+        hold_count = 0
         t_4_p.Start()
     End Sub
     Private Sub Button12_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button12.MouseUp
         t_4_p.Stop()
     End Sub
     Private Sub Button11_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button11.MouseDown
-        i = 0
+        hold_count = 0
         t_4_m.Start()
     End Sub
     Private Sub Button11_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button11.MouseUp
         t_4_m.Stop()
     End Sub
     Private Sub Button14_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button14.MouseDown
-        i = 0
+        hold_count = 0
         t_3_p.Start()
     End Sub
     Private Sub Button14_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button14.MouseUp
         t_3_p.Stop()
     End Sub
     Private Sub Button13_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button13.MouseDown
-        i = 0
+        hold_count = 0
         t_3_m.Start()
     End Sub
     Private Sub Button13_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button13.MouseUp
         t_3_m.Stop()
     End Sub
     Private Sub Button16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button16.MouseDown
-        i = 0
+        hold_count = 0
         t_2_p.Start()
     End Sub
     Private Sub Button16_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button16.MouseUp
         t_2_p.Stop()
     End Sub
     Private Sub Button15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button15.MouseDown
-        i = 0
+        hold_count = 0
         t_2_m.Start()
     End Sub
     Private Sub Button15_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button15.MouseUp

@@ -27,8 +27,8 @@ Public Class apdc
     ''' <summary>
     ''' Tick counter since the last press, shared by all eight timers.
     ''' </summary>
-    Private i As Integer
-    Private z As Integer = 3
+    Private hold_count As Integer
+    Private wait_int As Integer = 3
 
 #End Region
 #Region "Events"
@@ -61,10 +61,10 @@ Public Class apdc
     ''' </summary>
     <DefaultValue(3)> Public Property wait() As Integer
         Get
-            Return z
+            Return wait_int
         End Get
         Set(ByVal value As Integer)
-            z = value
+            wait_int = value
         End Set
     End Property
     <DefaultValue(9999)> Public Property maxdc() As Integer
@@ -483,12 +483,12 @@ l0:
     Private Sub t_1_p_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_1_p.Tick
 
 
-        ' The first z+1 ticks after a press only count. The button's Click on release still adds
+        ' The first wait + 1 ticks after a press only count. The button's Click on release still adds
         ' one step, so a short press moves the value once.
-        If i > z Then
+        If hold_count > wait_int Then
             increase(1000)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
 
@@ -497,10 +497,10 @@ l0:
     Private Sub t_1_m_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_1_m.Tick
 
 
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(1000)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
@@ -508,10 +508,10 @@ l0:
     Private Sub t_2_p_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_2_p.Tick
 
 
-        If i > z Then
+        If hold_count > wait_int Then
             increase(100)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
@@ -519,39 +519,39 @@ l0:
     Private Sub t_2_m_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_2_m.Tick
 
 
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(100)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
 
     Private Sub t_3_p_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_3_p.Tick
 
-        If i > z Then
+        If hold_count > wait_int Then
             increase(10)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
 
     Private Sub t_3_m_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_3_m.Tick
 
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(10)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
 
     ''' <summary>
-    ''' Resetting i gives every press the full delay before repeating.
+    ''' Resetting hold_count gives every press the full delay before repeating.
     ''' </summary>
     Private Sub btnp_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnp_4.MouseDown
-        i = 0
+        hold_count = 0
         t_1_p.Start()
 
     End Sub
@@ -563,7 +563,7 @@ l0:
 
     Private Sub btnm_4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnm_4.MouseDown
 
-        i = 0
+        hold_count = 0
         t_1_m.Start()
 
     End Sub
@@ -574,7 +574,7 @@ l0:
     End Sub
 
     Private Sub btnp_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnp_3.MouseDown
-        i = 0
+        hold_count = 0
         t_2_p.Start()
 
     End Sub
@@ -585,7 +585,7 @@ l0:
     End Sub
 
     Private Sub btnm_3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnm_3.MouseDown
-        i = 0
+        hold_count = 0
         t_2_m.Start()
 
     End Sub
@@ -595,7 +595,7 @@ l0:
     End Sub
 
     Private Sub btnp_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnp_2.MouseDown
-        i = 0
+        hold_count = 0
         t_3_p.Start()
 
     End Sub
@@ -605,7 +605,7 @@ l0:
     End Sub
 
     Private Sub btnm_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnm_2.MouseDown
-        i = 0
+        hold_count = 0
         t_3_m.Start()
 
     End Sub
@@ -627,24 +627,24 @@ l0:
     End Sub
 
     Private Sub t_4_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(1)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
 
     Private Sub t_4_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(1)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
 
     Private Sub btnp_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnp_1.MouseDown
-        i = 0
+        hold_count = 0
         t_4_p.Start()
     End Sub
 
@@ -653,7 +653,7 @@ l0:
     End Sub
 
     Private Sub btnm_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnm_1.MouseDown
-        i = 0
+        hold_count = 0
         t_4_m.Start()
     End Sub
 

@@ -80,13 +80,13 @@ Public Event freqchange()
   Public Property wait() As Integer
 
         Get
-            Return z
+            Return wait_int
 
         End Get
 
         Set(ByVal valor As Integer)
 
-            z = valor
+            wait_int = valor
 
         End Set
 
@@ -100,8 +100,8 @@ Public Event freqchange()
     Private minfreq_int As Double = 0.1 ' Hz
     Private oks As Boolean = False
     Private speed_int As Integer = 100
-    Private i As Integer
-    Private z As Integer = 3
+    Private hold_count As Integer
+    Private wait_int As Integer = 3
 
 #End Region
 
@@ -695,47 +695,47 @@ L0:
 
 
     ''' <summary>
-    ''' i counts ticks since the button went down. The first z+1 ticks only count, so with wait 3
-    ''' and speed 100 the first repeat comes about 500 ms after the press. The Click raised on
-    ''' release adds one step of its own.
+    ''' hold_count counts ticks since the button went down. The first wait + 1 ticks only count, so
+    ''' with wait 3 and speed 100 the first repeat comes about 500 ms after the press. The Click
+    ''' raised on release adds one step of its own.
     ''' </summary>
     Private Sub t_6_p_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_6_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox4)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
     End Sub
     Private Sub t_6_m_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_6_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox4)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
     End Sub
 
     Private Sub t_5_p_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_5_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox5)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
     End Sub
     Private Sub t_5_m_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_5_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox5)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
@@ -743,21 +743,21 @@ L0:
 
 
     Private Sub t_4_p_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_4_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox6)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
     End Sub
     Private Sub t_4_m_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_4_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox6)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
@@ -765,21 +765,21 @@ L0:
 
 
     Private Sub t_3_p_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_3_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox7)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
     End Sub
     Private Sub t_3_m_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_3_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox7)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
@@ -787,21 +787,21 @@ L0:
 
 
     Private Sub t_2_p_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_2_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox8)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
     End Sub
     Private Sub t_2_m_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_2_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox8)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
@@ -809,21 +809,21 @@ L0:
 
 
     Private Sub t_1_p_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_1_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increase(TextBox9)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
     End Sub
     Private Sub t_1_m_Tick(ByVal Sender As Object, ByVal E As System.EventArgs) Handles t_1_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decrease(TextBox9)
 
         Else
-            i = i + 1
+            hold_count = hold_count + 1
 
         End If
 
@@ -831,10 +831,10 @@ L0:
 
 
     ''' <summary>
-    ''' i is shared by all twelve timers, and each MouseDown resets it to restart the wait.
+    ''' hold_count is shared by all twelve timers, and each MouseDown resets it to restart the wait.
     ''' </summary>
     Private Sub Button8_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button8.MouseDown
-        i = 0
+        hold_count = 0
         t_6_p.Start()
 
     End Sub
@@ -843,7 +843,7 @@ L0:
 
     End Sub
     Private Sub Button7_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button7.MouseDown
-        i = 0
+        hold_count = 0
         t_6_m.Start()
 
     End Sub
@@ -853,7 +853,7 @@ L0:
     End Sub
 
     Private Sub Button10_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button10.MouseDown
-        i = 0
+        hold_count = 0
         t_5_p.Start()
 
     End Sub
@@ -862,7 +862,7 @@ L0:
 
     End Sub
     Private Sub Button9_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button9.MouseDown
-        i = 0
+        hold_count = 0
         t_5_m.Start()
 
     End Sub
@@ -874,7 +874,7 @@ L0:
 
 
     Private Sub Button12_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button12.MouseDown
-        i = 0
+        hold_count = 0
         t_4_p.Start()
 
     End Sub
@@ -883,7 +883,7 @@ L0:
 
     End Sub
     Private Sub Button11_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button11.MouseDown
-        i = 0
+        hold_count = 0
         t_4_m.Start()
 
     End Sub
@@ -894,7 +894,7 @@ L0:
 
 
     Private Sub Button14_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button14.MouseDown
-        i = 0
+        hold_count = 0
         t_3_p.Start()
 
     End Sub
@@ -903,7 +903,7 @@ L0:
 
     End Sub
     Private Sub Button13_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button13.MouseDown
-        i = 0
+        hold_count = 0
         t_3_m.Start()
 
     End Sub
@@ -914,7 +914,7 @@ L0:
 
 
     Private Sub Button16_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button16.MouseDown
-        i = 0
+        hold_count = 0
         t_2_p.Start()
 
     End Sub
@@ -923,7 +923,7 @@ L0:
 
     End Sub
     Private Sub Button15_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button15.MouseDown
-        i = 0
+        hold_count = 0
         t_2_m.Start()
 
     End Sub
@@ -934,7 +934,7 @@ L0:
 
 
     Private Sub Button18_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button18.MouseDown
-        i = 0
+        hold_count = 0
         t_1_p.Start()
 
     End Sub
@@ -943,7 +943,7 @@ L0:
 
     End Sub
     Private Sub Button17_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button17.MouseDown
-        i = 0
+        hold_count = 0
         t_1_m.Start()
 
     End Sub

@@ -8,13 +8,13 @@ Public Class apphase
     Dim oks As Boolean = False
 
     Private speed_int As Integer = 100
-    Private i As Integer
+    Private hold_count As Integer
     ''' <summary>
-    ''' Hold counter and its limit. A held button steps only once i exceeds z, so the first repeat
-    ''' comes on tick z + 2. With wait 3 and speed 100 that is after about 500 ms, then every 100
-    ''' ms.
+    ''' Hold counter and its limit. A held button steps only once hold_count exceeds wait_int, so the
+    ''' first repeat comes on tick wait + 2. With wait 3 and speed 100 that is after about 500 ms,
+    ''' then every 100 ms.
     ''' </summary>
-    Private z As Integer = 3
+    Private wait_int As Integer = 3
 
     ''' <summary>
     ''' Setting speed rewrites the interval of all eight repeat timers. Windows Forms timers reject
@@ -35,10 +35,10 @@ Public Class apphase
     ''' </summary>
     <System.ComponentModel.DefaultValue(3)> Public Property wait() As Integer
         Get
-            Return z
+            Return wait_int
         End Get
         Set(ByVal value As Integer)
-            z = value
+            wait_int = value
         End Set
     End Property
     'event
@@ -160,7 +160,6 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         oks = False
         Dim s As String
         s = txtdbm_2.Text.PadLeft(1, "0"c) + txtdbm_1.Text.PadLeft(1, "0"c) + txtdbm_0.Text.PadLeft(1, "0"c) + txtdbm_3.Text.PadLeft(1, "0"c)
-        ' This local i hides the hold counter field.
         Dim i As Int32 = APConv.StrToI32(s)
         i += val
         ' Past 360.0 the value restarts at 0 rather than wrapping by modulo: 350.0 plus 100.0
@@ -289,59 +288,59 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     'events
 
     Private Sub t_1_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_1_p.Tick
-        ' Ticks only count until i passes z, and after that each tick steps. A press shorter than
-        ' that pause gets its single step from Click alone.
-        If i > z Then
+        ' Ticks only count until hold_count passes wait, and after that each tick steps. A press
+        ' shorter than that pause gets its single step from Click alone.
+        If hold_count > wait_int Then
             increasedb(1000)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
     Private Sub t_1_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_1_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(1000)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
     Private Sub t_2_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(100)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
     Private Sub t_2_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(100)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
     Private Sub t_3_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(10)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
     Private Sub t_3_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(10)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
     Private Sub btndbmp_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_2.MouseDown
-        ' Resetting i restarts the pause on every press. i is shared by all eight timers, which
+        ' Resetting hold_count restarts the pause on every press. It is shared by all eight timers, which
         ' works while only one button is held.
-        i = 0
+        hold_count = 0
         t_1_p.Start()
     End Sub
 
@@ -352,7 +351,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub btndbmm_2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_2.MouseDown
-        i = 0
+        hold_count = 0
         t_1_m.Start()
     End Sub
 
@@ -361,7 +360,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub btndbmp_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_1.MouseDown
-        i = 0
+        hold_count = 0
         t_2_p.Start()
     End Sub
 
@@ -370,7 +369,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub btndbmm_1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_1.MouseDown
-        i = 0
+        hold_count = 0
         t_2_m.Start()
     End Sub
 
@@ -379,7 +378,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub btndbmp_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_0.MouseDown
-        i = 0
+        hold_count = 0
         t_3_p.Start()
     End Sub
 
@@ -388,7 +387,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub btndbmm_0_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_0.MouseDown
-        i = 0
+        hold_count = 0
         t_3_m.Start()
     End Sub
 
@@ -424,18 +423,18 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub t_4_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(1)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
     Private Sub t_4_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(1)
         Else
-            i += 1
+            hold_count += 1
         End If
     End Sub
 
@@ -452,7 +451,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub btndbmp_3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_3.MouseDown
-        i = 0
+        hold_count = 0
         t_4_p.Start()
     End Sub
 
@@ -465,7 +464,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
 
     Private Sub btndbmm_3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_3.MouseDown
-        i = 0
+        hold_count = 0
         t_4_m.Start()
     End Sub
 

@@ -19,14 +19,14 @@ Public Class appwr
     Private oks As Boolean = False
     Private speed_int As Integer = 100
     ''' <summary>
-    ''' Tick counter for hold-to-repeat. It is reset on each MouseDown and compared with z.
+    ''' Tick counter for hold-to-repeat. It is reset on each MouseDown and compared with wait_int.
     ''' </summary>
-    Private i As Integer
+    Private hold_count As Integer
     ''' <summary>
-    ''' Ticks to skip before repeating. With z = 3, ticks 1 to 4 only count, so the first repeat
+    ''' Ticks to skip before repeating. With wait 3, ticks 1 to 4 only count, so the first repeat
     ''' comes on tick 5, about 500 ms at speed 100.
     ''' </summary>
-    Private z As Integer = 3
+    Private wait_int As Integer = 3
 
     Public Event pwrchange()
     Public block As Boolean
@@ -105,10 +105,10 @@ Public Class appwr
     <System.ComponentModel.DefaultValue(3)> _
     Public Property wait() As Integer
         Get
-            Return z
+            Return wait_int
         End Get
         Set(ByVal o As Integer)
-            z = o
+            wait_int = o
 
         End Set
     End Property
@@ -188,7 +188,6 @@ Public Class appwr
             If sender.Text = "" Or sender.Text = " " Then
                 If sender.Text = " " Then sender.Text = ""
             Else
-                ' This local shadows the field i, so validation does not disturb the hold counter.
                 Dim i As Integer
                 i = CInt(sender.Text)
             End If
@@ -319,59 +318,59 @@ bad_pwr:
     End Function
 
     Private Sub tHold_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tHold.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             If digitWeight > 0 Then
                 increasedb(digitWeight)
             Else
                 decreasedb(-digitWeight)
             End If
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_1_p_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_1_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(100)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_1_m_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_1_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(100)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
     Private Sub t_2_p_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_2_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(10)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
     Private Sub t_2_m_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_2_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(10)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
     Private Sub t_3_p_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_3_p.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(1)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
     Private Sub t_3_m_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles t_3_m.Tick
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(1)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
@@ -382,7 +381,7 @@ bad_pwr:
     ''' </summary>
     Private digitWeight As Integer
     Private Sub startHoldCounter(ByVal weight As Integer)
-        i = 0
+        hold_count = 0
         digitWeight = weight
         tHold.Start()
     End Sub
@@ -415,8 +414,8 @@ bad_pwr:
     End Sub
 
     Private Sub btndbmp_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_2.MouseDown
-        ' The counter is reset so that each press waits z ticks again before repeating.
-        i = 0
+        ' The counter is reset so that each press waits wait ticks again before repeating.
+        hold_count = 0
         t_1_p.Start()
 
     End Sub
@@ -426,7 +425,7 @@ bad_pwr:
     End Sub
 
     Private Sub btndbmm_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_2.MouseDown
-        i = 0
+        hold_count = 0
         t_1_m.Start()
     End Sub
 
@@ -435,7 +434,7 @@ bad_pwr:
     End Sub
 
     Private Sub btndbmp_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_1.MouseDown
-        i = 0
+        hold_count = 0
         t_2_p.Start()
     End Sub
 
@@ -444,7 +443,7 @@ bad_pwr:
     End Sub
 
     Private Sub btndbmm_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_1.MouseDown
-        i = 0
+        hold_count = 0
         t_2_m.Start()
     End Sub
 
@@ -453,7 +452,7 @@ bad_pwr:
     End Sub
 
     Private Sub btndbmp_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_0.MouseDown
-        i = 0
+        hold_count = 0
         t_3_p.Start()
     End Sub
 
@@ -462,7 +461,7 @@ bad_pwr:
     End Sub
 
     Private Sub btndbmm_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_0.MouseDown
-        i = 0
+        hold_count = 0
         t_3_m.Start()
     End Sub
 

@@ -82,16 +82,16 @@ Public Class appwr_v2
     ''' This tick counter is shared by all six repeat timers. Each MouseDown resets it, which is
     ''' enough while only one button is held.
     ''' </summary>
-    Dim i As Integer
-    Dim z As Integer = 3
+    Dim hold_count As Integer
+    Dim wait_int As Integer = 3
 
     <System.ComponentModel.DefaultValue(3)> _
                 Public Property wait() As Integer
         Get
-            Return z
+            Return wait_int
         End Get
         Set(ByVal value As Integer)
-            z = value
+            wait_int = value
         End Set
     End Property
 
@@ -427,64 +427,64 @@ L0:
 #Region "Power++"
 
     Private Sub t_1_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_1_p.Tick
-        ' The first z+1 ticks after MouseDown only count, which gives a hold delay before
+        ' The first wait + 1 ticks after MouseDown only count, which gives a hold delay before
         ' repeating. With speed 100 and wait 3, the first repeated step comes on the fifth tick,
         ' about 500 ms after the press.
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(100)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
 
     Private Sub t_1_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_1_m.Tick
 
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(100)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
 
     End Sub
 
     Private Sub t_2_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_p.Tick
 
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(10)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
 
     Private Sub t_2_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_m.Tick
 
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(10)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
 
     Private Sub t_3_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_p.Tick
 
-        If i > z Then
+        If hold_count > wait_int Then
             increasedb(1)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
 
     Private Sub t_3_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_m.Tick
 
-        If i > z Then
+        If hold_count > wait_int Then
             decreasedb(1)
         Else
-            i = i + 1
+            hold_count = hold_count + 1
         End If
     End Sub
 
     Private Sub btndbmp_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_2.MouseDown
-        i = 0
+        hold_count = 0
         t_1_p.Start()
     End Sub
 
@@ -493,7 +493,7 @@ L0:
     End Sub
 
     Private Sub btndbmm_2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_2.MouseDown
-        i = 0
+        hold_count = 0
         t_1_m.Start()
     End Sub
 
@@ -502,7 +502,7 @@ L0:
     End Sub
 
     Private Sub btndbmp_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_1.MouseDown
-        i = 0
+        hold_count = 0
         t_2_p.Start()
     End Sub
 
@@ -511,7 +511,7 @@ L0:
     End Sub
 
     Private Sub btndbmm_1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_1.MouseDown
-        i = 0
+        hold_count = 0
         t_2_m.Start()
     End Sub
 
@@ -520,7 +520,7 @@ L0:
     End Sub
 
     Private Sub btndbmp_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmp_0.MouseDown
-        i = 0
+        hold_count = 0
         t_3_p.Start()
     End Sub
 
@@ -529,7 +529,7 @@ L0:
     End Sub
 
     Private Sub btndbmm_0_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btndbmm_0.MouseDown
-        i = 0
+        hold_count = 0
         t_3_m.Start()
     End Sub
 
