@@ -44,10 +44,6 @@ Public Class apc_small
 
     ' property variables
     Const MAX_DIGITS_FRAC As Integer = 6    ' Attention: you must reduce size of control if this number is changed
-    ''' <summary>
-    ''' The loops over 0 To 10 and 0 To 5, and the offset 12 in Double2Ctrl, are written for these
-    ''' two values.
-    ''' </summary>
     Const MAX_DIGITS As Integer = 11        ' Attention: you must reduce size of control if this number is changed
     Dim MaxValI As Double = 1
     Dim MinValI As Double = 0
@@ -394,7 +390,7 @@ Public Class apc_small
         ' Find signal offset value for hit button
         Found = False
         If Not Found Then
-            For i = 0 To 10
+            For i = 0 To MAX_DIGITS - 1
                 If btnUpInt(i).Equals(sender) Then
                     DNo = i
                     OffsetValue = 10 ^ DNo
@@ -406,7 +402,7 @@ Public Class apc_small
         End If
 
         If Not Found Then
-            For i = 0 To 5
+            For i = 0 To MAX_DIGITS_FRAC - 1
                 If btnUpFrac(i).Equals(sender) Then
                     DNo = -1 - i
                     OffsetValue = 10 ^ DNo
@@ -418,7 +414,7 @@ Public Class apc_small
         End If
 
         If Not Found Then
-            For i = 0 To 10
+            For i = 0 To MAX_DIGITS - 1
                 If btnDownInt(i).Equals(sender) Then
                     DNo = i
                     OffsetValue = -(10 ^ DNo)
@@ -430,7 +426,7 @@ Public Class apc_small
         End If
 
         If Not Found Then
-            For i = 0 To 5
+            For i = 0 To MAX_DIGITS_FRAC - 1
                 If btnDownFrac(i).Equals(sender) Then
                     DNo = -1 - i
                     OffsetValue = -(10 ^ DNo)
@@ -457,11 +453,11 @@ Public Class apc_small
         Str = ""
         ' Reads all 11 integer boxes from tb10 down to tb0, hidden ones included. Digits beyond
         ' DigitsInt still count in the value.
-        For i = 0 To 10 Step 1
+        For i = 0 To MAX_DIGITS - 1 Step 1
             Str &= tbInt(MAX_DIGITS - i - 1).Text().PadLeft(1, "0"c)
         Next i
         Str = Str & APConv.DecimalSeparator
-        For i = 0 To 5 Step 1
+        For i = 0 To MAX_DIGITS_FRAC - 1 Step 1
             Str = Str & tbFrac(i).Text().PadLeft(1, "0"c)
         Next i
         Try
@@ -500,11 +496,11 @@ Public Class apc_small
             btnSign.Text = "+"
         End If
 
-        For i = 0 To 10
+        For i = 0 To MAX_DIGITS - 1
             tbInt(i).Text = ValStr.Substring(MAX_DIGITS - i - 1, 1)
         Next i
-        For i = 0 To 5
-            tbFrac(i).Text = ValStr.Substring(12 + i, 1)
+        For i = 0 To MAX_DIGITS_FRAC - 1
+            tbFrac(i).Text = ValStr.Substring(MAX_DIGITS + 1 + i, 1)
         Next i
 
         Exit Sub
