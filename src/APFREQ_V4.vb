@@ -135,8 +135,7 @@ ll:     MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     Private Sub decrease(ByVal send As TextBox)
         oks = False
         Dim formula As String = TextBox6.Text.PadLeft(1, "0"c) & TextBox7.Text.PadLeft(1, "0"c) & TextBox8.Text.PadLeft(1, "0"c)
-        Dim d As Double = 0
-        d = APConv.StrToD(formula)
+        Dim d As Double = APConv.StrToD(formula)
         Select Case send.Name
             Case "TextBox6"
                 If send.Text <> "0" Then d = d - 100
@@ -208,8 +207,7 @@ ll:     MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     End Sub
     Public Function getfreq() As String
         ' An empty box reads as 0, so "1", "" and "5" give "105".
-        Dim fq As String = TextBox6.Text.PadLeft(1, "0"c) & TextBox7.Text.PadLeft(1, "0"c) & TextBox8.Text.PadLeft(1, "0"c)
-        Return fq
+        Return TextBox6.Text.PadLeft(1, "0"c) & TextBox7.Text.PadLeft(1, "0"c) & TextBox8.Text.PadLeft(1, "0"c)
     End Function
     ''' <summary>
     ''' While a button is held, the first wait + 1 ticks only count in hold_count, and each later

@@ -247,7 +247,7 @@ Public Class apc_freq
         Dim i As Integer
 
         For i = 0 To 10
-            tmp &= tbInt(11 - i - 1).Text.PadLeft(1, "0"c)
+            tmp &= tbInt(10 - i).Text.PadLeft(1, "0"c)
         Next
 
         tmp &= APConv.DecimalSeparator
@@ -286,7 +286,7 @@ Public Class apc_freq
 
         Dim i As Integer
         For i = 0 To 10
-            tbInt(i).Text = tmp.Substring(11 - i - 1, 1)
+            tbInt(i).Text = tmp.Substring(10 - i, 1)
         Next
 
         For i = 0 To 2

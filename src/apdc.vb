@@ -172,8 +172,8 @@ Public Class apdc
 
             ' A blank box skips the numeric check. A single space is cleared so it can't end up in
             ' the joined digits.
-            If sender.Text = "" = True Or sender.Text = " " = True Then
-                If sender.Text = " " = True Then
+            If sender.Text = "" Or sender.Text = " " Then
+                If sender.Text = " " Then
                     sender.Text = ""
                 End If
 

@@ -231,7 +231,7 @@ Public Class apfreq_v2
     Private Function Ctrl2Double() As Double
         Dim s As String = ""
         For i = 0 To 10
-            s &= tbInt(11 - i - 1).Text.PadLeft(1, "0"c)
+            s &= tbInt(10 - i).Text.PadLeft(1, "0"c)
         Next
         s &= APConv.DecimalSeparator
         For i = 0 To 2
@@ -259,10 +259,10 @@ Public Class apfreq_v2
         End If
         For i = 0 To 10
             ' tbInt(i) takes character 10-i, so tbInt(0) holds the units digit.
-            tbInt(i).Text = (val.Substring(11 - i - 1, 1))
+            tbInt(i).Text = val.Substring(10 - i, 1)
         Next
         For i = 0 To 2
-            tbFrac(i).Text = (val.Substring(12 + i, 1))
+            tbFrac(i).Text = val.Substring(12 + i, 1)
         Next
     End Sub
 
@@ -412,8 +412,7 @@ Public Class apfreq_v2
 
     'reshape object
     Public Sub Reshape()
-        Dim maxdigitpos As Integer = 5
-        Dim xg As Integer = maxdigitpos
+        Dim xg As Integer = 5
         Dim group As Integer = 0
         Dim tmp As Integer
         'Icons

@@ -378,8 +378,6 @@ L0:
         temp_s = TextBox4.Text.PadLeft(1, "0"c) + TextBox5.Text.PadLeft(1, "0"c) + TextBox6.Text.PadLeft(1, "0"c) + TextBox7.Text.PadLeft(1, "0"c) + TextBox8.Text.PadLeft(1, "0"c) + APConv.DecimalSeparator + 
                  TextBox9.Text.PadLeft(1, "0"c)
 
-        freq = 0 'delete all
-
         freq = APConv.StrToD(temp_s)
 
         Select Case send.Name
@@ -683,11 +681,9 @@ L0:
     End Sub
 
     Public Function getfreq() As String
-        Dim temp As String
         ' Text as displayed, with APConv.DecimalSeparator between the whole digits and tenths. A
         ' box left empty reads as 0.
-        temp = TextBox4.Text.PadLeft(1, "0"c) + TextBox5.Text.PadLeft(1, "0"c) + TextBox6.Text.PadLeft(1, "0"c) + TextBox7.Text.PadLeft(1, "0"c) + TextBox8.Text.PadLeft(1, "0"c) + APConv.DecimalSeparator + TextBox9.Text.PadLeft(1, "0"c)
-        Return temp
+        Return TextBox4.Text.PadLeft(1, "0"c) + TextBox5.Text.PadLeft(1, "0"c) + TextBox6.Text.PadLeft(1, "0"c) + TextBox7.Text.PadLeft(1, "0"c) + TextBox8.Text.PadLeft(1, "0"c) + APConv.DecimalSeparator + TextBox9.Text.PadLeft(1, "0"c)
     End Function
 
 

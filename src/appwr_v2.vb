@@ -203,7 +203,7 @@ Public Class appwr_v2
             Dim st As String = txtdbm_2.Text.PadLeft(1, "0"c) & txtdbm_1.Text.PadLeft(1, "0"c) & txtdbm_0.Text.PadLeft(1, "0"c)
             Dim pwr As Double = APConv.StrToD(st)
             If btnplusminus.Text = "-" Then
-                pwr = 0 - pwr
+                pwr = -pwr
             End If
             If (pwr > maxpwr_int) Or (pwr < minpwr_int) Then
                 ' setpwr writes the nearest limit, sign and digits, and raises pwrchange once.

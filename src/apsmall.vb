@@ -397,7 +397,7 @@ Public Class apsmall
             Val = ValI
             MsgBox("Enter numbers!!!", vbOKOnly, "Attention!!!")
         End Try
-        Return (Val)
+        Return Val
     End Function
 
     Private Sub Double2Ctrl(ByVal ValDbl As Double)
@@ -495,7 +495,7 @@ Public Class apsmall
             setDigitIntX(n, dx)
             setDigitIntVisible(n, True)
             dx += 28
-            If n Mod 3 = 0 And n > 0 And DigitGroupI Then dx += 2 + 2
+            If n Mod 3 = 0 And n > 0 And DigitGroupI Then dx += 4
         Next n
 
         If DigitsFracI > 0 Then
@@ -511,7 +511,7 @@ Public Class apsmall
             dx += 28
             ' Fractional groups are also counted from the point, and no gap follows the last
             ' digit.
-            If (n + 1) Mod 3 = 0 And n < DigitsFracI - 1 And DigitGroupI Then dx += 2 + 2
+            If (n + 1) Mod 3 = 0 And n < DigitsFracI - 1 And DigitGroupI Then dx += 4
         Next n
 
         For n = DigitsIntI To 9
