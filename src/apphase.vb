@@ -2,7 +2,7 @@ Public Class apphase
 
     ''' <summary>
     ''' Gate for send: while False, TextChanged does nothing, so the digit boxes can be rewritten
-    ''' without each write raising phasechange. It starts False, and only increasedb, decreasedb,
+    ''' without each write raising phasechange. It starts False, and only increase, decrease,
     ''' setphase and the error path in send set it True.
     ''' </summary>
     Dim oks As Boolean = False
@@ -73,27 +73,27 @@ Public Class apphase
     End Sub
 
     Private Sub btndbmp_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmp_2.Click
-        increasedb(1000)
+        increase(1000)
     End Sub
 
     Private Sub btndbmp_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmp_1.Click
-        increasedb(100)
+        increase(100)
     End Sub
 
     Private Sub btndbmp_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmp_0.Click
-        increasedb(10)
+        increase(10)
     End Sub
 
     Private Sub btndbmm_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmm_2.Click
-        decreasedb(1000)
+        decrease(1000)
     End Sub
 
     Private Sub btndbmm_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmm_1.Click
-        decreasedb(100)
+        decrease(100)
     End Sub
 
     Private Sub btndbmm_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmm_0.Click
-        decreasedb(10)
+        decrease(10)
     End Sub
 
     Private Sub txtdbm_2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdbm_2.TextChanged
@@ -154,7 +154,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
     ''' val is in tenths of a degree: 1000 is 100.0 and 1 is 0.1. The value is kept as four digits
     ''' (hundreds, tens, units, tenths), so 123.4 is 1234.
     ''' </summary>
-    Private Sub increasedb(ByVal val As Integer)
+    Private Sub increase(ByVal val As Integer)
         ' Stops the four box writes below from each running send. The single send at the end
         ' raises one phasechange.
         oks = False
@@ -194,7 +194,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         send(txtdbm_2)
     End Sub
 
-    Private Sub decreasedb(ByVal val As Integer)
+    Private Sub decrease(ByVal val As Integer)
         oks = False
         Dim s As String
         s = txtdbm_2.Text.PadLeft(1, "0"c) + txtdbm_1.Text.PadLeft(1, "0"c) + txtdbm_0.Text.PadLeft(1, "0"c) + txtdbm_3.Text.PadLeft(1, "0"c)
@@ -291,7 +291,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
         ' Ticks only count until hold_count passes wait, and after that each tick steps. A press
         ' shorter than that pause gets its single step from Click alone.
         If hold_count > wait_int Then
-            increasedb(1000)
+            increase(1000)
         Else
             hold_count += 1
         End If
@@ -299,7 +299,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
 
     Private Sub t_1_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_1_m.Tick
         If hold_count > wait_int Then
-            decreasedb(1000)
+            decrease(1000)
         Else
             hold_count += 1
         End If
@@ -307,7 +307,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
 
     Private Sub t_2_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_p.Tick
         If hold_count > wait_int Then
-            increasedb(100)
+            increase(100)
         Else
             hold_count += 1
         End If
@@ -315,7 +315,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
 
     Private Sub t_2_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_2_m.Tick
         If hold_count > wait_int Then
-            decreasedb(100)
+            decrease(100)
         Else
             hold_count += 1
         End If
@@ -323,7 +323,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
 
     Private Sub t_3_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_p.Tick
         If hold_count > wait_int Then
-            increasedb(10)
+            increase(10)
         Else
             hold_count += 1
         End If
@@ -331,7 +331,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
 
     Private Sub t_3_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_3_m.Tick
         If hold_count > wait_int Then
-            decreasedb(10)
+            decrease(10)
         Else
             hold_count += 1
         End If
@@ -424,7 +424,7 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
 
     Private Sub t_4_p_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_p.Tick
         If hold_count > wait_int Then
-            increasedb(1)
+            increase(1)
         Else
             hold_count += 1
         End If
@@ -432,18 +432,18 @@ err:    MsgBox("Enter numbers!!!", MsgBoxStyle.OkOnly, "Attention!!!")
 
     Private Sub t_4_m_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t_4_m.Tick
         If hold_count > wait_int Then
-            decreasedb(1)
+            decrease(1)
         Else
             hold_count += 1
         End If
     End Sub
 
     Private Sub btndbmp_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmp_3.Click
-        increasedb(1)
+        increase(1)
     End Sub
 
     Private Sub btndbmm_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndbmm_3.Click
-        decreasedb(1)
+        decrease(1)
     End Sub
 
     Private Sub txtdbm_3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdbm_3.TextChanged
