@@ -245,10 +245,10 @@ Public Class apsmall
                 btnU5.Click, btnU4.Click, btnU3.Click, btnU2.Click, btnU1.Click, btnU0.Click, btnD9.Click, btnD8.Click, btnD7.Click, btnD6.Click, btnD5.Click, _
                 btnD4.Click, btnD3.Click, btnD2.Click, btnD1.Click, btnD0.Click, btnUK1.Click, btnUK2.Click, btnUK3.Click, btnUK4.Click, btnUK5.Click, btnDK1.Click, btnDK2.Click, btnDK3.Click, btnDK4.Click, btnDK5.Click
         If Not InitDone Then Exit Sub
-        Dim symbolVal As Double
-        symbolVal = FindBtnOffsetValue(sender)
+        Dim Offset As Double
+        Offset = FindBtnOffsetValue(sender)
         OmitTbEvent = True
-        AddOffset(symbolVal)
+        AddOffset(Offset)
         OmitTbEvent = False
         send()
     End Sub
